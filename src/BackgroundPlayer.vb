@@ -3,13 +3,13 @@
 ''' txtPanelStatus boxes act as inputs, and their TextChanged handlers choose the image.
 ''' </summary>
 Public Class BackgroundPlayer
-    Dim BgSonglist1 As String = Application.StartupPath & "\source\image\songlist.png"
-    Dim BgPlaylist1 As String = Application.StartupPath & "\source\image\playlist.png"
-    Dim BgMovielist1 As String = Application.StartupPath & "\source\image\movielist.png"
-    Dim BgHitlist1 As String = Application.StartupPath & "\source\image\hitlist.png"
-    Dim BgNewlist1 As String = Application.StartupPath & "\source\image\new.png"
-    Dim BgPopularlist1 As String = Application.StartupPath & "\source\image\popular.png"
-    Dim BgPanelIdle As String = Application.StartupPath & "\source\image\idle2.png"
+    Dim BgSonglist1 As String = Application.StartupPath & "\source\image\songlist.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Dim BgPlaylist1 As String = Application.StartupPath & "\source\image\playlist.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Dim BgMovielist1 As String = Application.StartupPath & "\source\image\movielist.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Dim BgHitlist1 As String = Application.StartupPath & "\source\image\hitlist.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Dim BgNewlist1 As String = Application.StartupPath & "\source\image\new.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Dim BgPopularlist1 As String = Application.StartupPath & "\source\image\popular.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Dim BgPanelIdle As String = Application.StartupPath & "\source\image\idle2.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
 
     Private Sub BackgroundPlayer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.CenterToScreen()

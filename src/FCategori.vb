@@ -77,7 +77,7 @@ Public Class FCategori
 
     Private Sub FCategori_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'image background
-        Dim filename As String = Application.StartupPath & "\source\image\cat.png"
+        Dim filename As String = Application.StartupPath & "\source\image\cat.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
         Me.BackgroundImage = System.Drawing.Image.FromFile(filename)
 
         FLoading.lbl_formmuncul.Text = 6

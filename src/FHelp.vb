@@ -132,8 +132,8 @@ Public Class FHelp
     End Sub
 
     Private Sub FHelp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim help As String = Application.StartupPath & "\source\image\help.png"
-        Dim about As String = Application.StartupPath & "\source\image\about.png"
+        Dim help As String = Application.StartupPath & "\source\image\help.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+        Dim about As String = Application.StartupPath & "\source\image\about.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
         ' "4:3" gets 1024x768 and any other value 1280x720, replacing the designer size of
         ' 1024x732.
         If FLoading.lbl_resolusi.Text = "4:3" Then

@@ -3,7 +3,7 @@ Public Class FKey
     ''' The image path is built from the startup folder once per instance; Load throws if the file
     ''' is missing.
     ''' </summary>
-    Dim key As String = Application.StartupPath & "\source\image\key.png"
+    Dim key As String = Application.StartupPath & "\source\image\key.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
     Private Sub FKey_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If FLoading.txtScreen.Text = 1 Then
             PlayerBody.Activate()

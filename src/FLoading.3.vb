@@ -421,12 +421,12 @@ Partial Public Class FLoading
         ' tm_home starts for every screen value, even when neither branch ran.
         tm_home.Start()
     End Sub
-    Private Sub tm_map1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tm_map1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tm_map1.Tick
         ' Stopping first makes each Start give exactly one mapping pass.
         tm_map1.Stop()
         mappingnya()
     End Sub
-    Private Sub tm_map2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tm_map2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tm_map2.Tick
         ' Same one-shot pattern as tm_map1.
         tm_map2.Stop()
         mappingnya()

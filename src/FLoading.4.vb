@@ -633,7 +633,7 @@ Partial Public Class FLoading
                         ' In the active state the third screen shows BgFlashDualPlaylist with
                         ' FThirdPlaylist. promo_playlist is used only when the room returns to
                         ' idle.
-                        FThirdScreen.AxShockwaveFlash1.Movie = BgFlashDualPlaylist
+                        FThirdScreen.AxShockwaveFlash1.Movie = PlayerDouble.BgFlashDualPlaylist
                         FThirdScreen.AxShockwaveFlash1.AllowFullScreen = True
                         FThirdScreen.AxShockwaveFlash1.Play()
                         FThirdPlaylist.Show()

@@ -261,6 +261,11 @@ Partial Public Class FLoading
     End Sub
 
     Private Sub FLoading_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Each setting of My.Settings is read into the field of the same name.
+        For Each setting As System.Configuration.SettingsProperty In My.Settings.Properties
+            GetType(FLoading).GetField(setting.Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).SetValue(Me, My.Settings(setting.Name))
+        Next
+        promo_playlist = Application.StartupPath & promo_playlist
 
         ' Task manager and the keyboard are locked before any settings are shown or checked.
         Call Kunci("taskmgr")
@@ -311,7 +316,7 @@ Partial Public Class FLoading
             CenterToScreen()
         End If
 
-        path = Application.StartupPath & "\source\image\loading.png"
+        path = Application.StartupPath & "\source\image\loading.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
 
         ' Image.FromFile keeps loading.png locked while the image is in use, and it throws if the
         ' file is missing.

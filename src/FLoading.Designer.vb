@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class FLoading
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1114,4 +1130,25 @@ Partial Class FLoading
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents dg_playlist As System.Windows.Forms.DataGridView
+    Friend WithEvents id_lagu As System.Windows.Forms.Label
+    Friend WithEvents lbl_categorinya As System.Windows.Forms.Label
+    Friend WithEvents lbl_ext As System.Windows.Forms.Label
+    Friend WithEvents lbl_idlaguroyalti As System.Windows.Forms.Label
+    Friend WithEvents lbl_member As System.Windows.Forms.Label
+    Friend WithEvents lbl_selected As System.Windows.Forms.Label
+    Friend WithEvents txtPathLagu1 As System.Windows.Forms.Label
+    Friend WithEvents txtPathLagu2 As System.Windows.Forms.Label
+    Friend WithEvents txtPathvalue As System.Windows.Forms.Label
+    Friend WithEvents txtPathvalue1 As System.Windows.Forms.Label
+    Friend WithEvents txtPathvalue2 As System.Windows.Forms.Label
+    Friend WithEvents txt_all As System.Windows.Forms.Label
+    Friend WithEvents txt_log As System.Windows.Forms.Label
+    Friend WithEvents txt_playlist As System.Windows.Forms.Label
+    Friend WithEvents txthelp_about As System.Windows.Forms.Label
+    Friend WithEvents txtjual As System.Windows.Forms.Label
+    Friend WithEvents txtpopular As System.Windows.Forms.Label
+    Friend WithEvents txtpreset_form As System.Windows.Forms.Label
+    Friend WithEvents txtstatusnya As System.Windows.Forms.Label
+    Friend WithEvents txtvocal As System.Windows.Forms.Label
 End Class

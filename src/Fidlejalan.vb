@@ -3,7 +3,7 @@
 ''' it back to 0.
 ''' </summary>
 Public Class Fidlejalan
-    Dim pnlIdle As String = Application.StartupPath & "\source\image\idle1.png"
+    Dim pnlIdle As String = Application.StartupPath & "\source\image\idle1.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
         Get
             Dim params As System.Windows.Forms.CreateParams = MyBase.CreateParams

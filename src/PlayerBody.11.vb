@@ -95,7 +95,7 @@ Partial Public Class PlayerBody
     End Sub
 
     Private Sub TimerCategory_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SplashCategory.Close()
+        FCategori.Close()
     End Sub
 
     Private Sub txtBy_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBy.Leave

@@ -287,7 +287,7 @@ Partial Public Class PlayerBody
         ' Each call starts a new thread and replaces the stored reference without waiting for the
         ' earlier one. If two loads overlap, they both write the shared dtSource, and the grid
         ' shows whichever finishes last.
-        programLoad = New Thread(AddressOf programLoadStart)
+        programLoad = New Thread(programLoadStart)
         ' A background thread does not keep the process alive when the forms close.
         programLoad.IsBackground = True
         programLoad.Name = "UpdateThreadLoad"
@@ -382,7 +382,7 @@ Partial Public Class PlayerBody
     ''' </summary>
     Private Sub DBQueryHits(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String)
 
-        programHits = New Thread(AddressOf programHitsStart)
+        programHits = New Thread(programHitsStart)
         programHits.IsBackground = True
         programHits.Name = "UpdateThreadHits"
         programHits.Start()
@@ -467,7 +467,7 @@ Partial Public Class PlayerBody
     ''' </summary>
     Private Sub DBQueryPopular(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String)
 
-        programPopular = New Thread(AddressOf programPopularStart)
+        programPopular = New Thread(programPopularStart)
         programPopular.IsBackground = True
         programPopular.Name = "UpdateThreadPopular"
         programPopular.Start()
@@ -549,7 +549,7 @@ Partial Public Class PlayerBody
     ''' </summary>
     Private Sub DBQueryNew(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String)
 
-        programNew = New Thread(AddressOf programNewStart)
+        programNew = New Thread(programNewStart)
         programNew.IsBackground = True
         programNew.Name = "UpdateThreadNew"
         programNew.Start()
@@ -627,7 +627,7 @@ Partial Public Class PlayerBody
     ''' </summary>
     Private Sub DBQuerySearch(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String, ByVal lcRecNo As String, ByVal lcPageSize As String)
 
-        programLoadSearch = New Thread(AddressOf programLoadSearchStart)
+        programLoadSearch = New Thread(programLoadSearchStart)
         programLoadSearch.IsBackground = True
         programLoadSearch.Name = "UpdateThreadSearch"
         programLoadSearch.Start()

@@ -332,11 +332,11 @@ Partial Public Class PlayerBody
             ' This is a separate If, not an ElseIf, but the branch above never sets txtcat to "2",
             ' so both never run on one press.
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
+                FCategori.Close()
+                FCategori.Dispose()
                 ' Setting the default form instance to Nothing makes the next use of
-                ' SplashCategory build a fresh form, not reuse the disposed one.
-                SplashCategory = Nothing
+                ' FCategori build a fresh form, not reuse the disposed one.
+                FCategori = Nothing
                 txtCategory.Text = FLoading.txtcategory.Text
                 timercat2.Start()
                 ' category() runs while txtcat is still "2". Only afterwards does txtcat become

@@ -99,9 +99,9 @@ Partial Public Class PlayerBody
                 End If
 
                 If FLoading.txtcat.Text = "2" Then
-                    SplashCategory.Close()
-                    SplashCategory.Dispose()
-                    SplashCategory = Nothing
+                    FCategori.Close()
+                    FCategori.Dispose()
+                    FCategori = Nothing
                     txtCategory.Text = FLoading.txtcategory.Text
                     timercat2.Start()
                     category()
@@ -198,9 +198,9 @@ Partial Public Class PlayerBody
             ' This block sits outside the txtcat "1" branch. When a category was just picked
             ' ("2"), it closes the splash, reloads the list and returns the flag to "1".
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtCategory.Text = FLoading.txtcategory.Text
                 timercat2.Start()
                 category()
@@ -258,9 +258,9 @@ Partial Public Class PlayerBody
             End If
 
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtCategory.Text = FLoading.txtcategory.Text
                 timercat2.Start()
                 category()
@@ -500,9 +500,9 @@ Partial Public Class PlayerBody
             End If
 
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtCategory.Text = FLoading.txtcategory.Text
                 timercat2.Start()
                 category()

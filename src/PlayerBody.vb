@@ -181,11 +181,11 @@ Partial Public Class PlayerBody
     ''' <summary>
     ''' Concatenated with + rather than &amp;; both operands are strings, so the result is the same.
     ''' </summary>
-    Dim BgPbArtist As String = Application.StartupPath + "\source\image\artist_one.png"
-    Dim BgPbTiitle As String = Application.StartupPath + "\source\image\title_one.png"
+    Dim BgPbArtist As String = Application.StartupPath + "\source\image\artist_one.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Dim BgPbTiitle As String = Application.StartupPath + "\source\image\title_one.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
     Dim panelbgSearch As String = Application.StartupPath + "\source\image\bgtxtsearch.png"
     Dim BgFlashPreset As String = Application.StartupPath & "\source\animation\effect"
-    Dim pbmic As String = Application.StartupPath & "\source\image\panah.png"
+    Dim pbmic As String = Application.StartupPath & "\source\image\panah.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
     Dim panelPreset As Boolean = False
     Dim RunText As String
     '------------------------new------------------------------

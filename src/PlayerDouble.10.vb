@@ -301,11 +301,11 @@ Partial Public Class PlayerDouble
 
             'keluar category menu
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                ' Clearing the default instance makes the next use of SplashCategory create a new
+                FCategori.Close()
+                FCategori.Dispose()
+                ' Clearing the default instance makes the next use of FCategori create a new
                 ' form rather than touch the disposed one.
-                SplashCategory = Nothing
+                FCategori = Nothing
                 txtCategory.Text = FLoading.txtcategory.Text
                 timercat2.Start()
                 category()
@@ -393,9 +393,9 @@ Partial Public Class PlayerDouble
 
                 'keluar category menu
                 If FLoading.txtcat.Text = "2" Then
-                    SplashCategory.Close()
-                    SplashCategory.Dispose()
-                    SplashCategory = Nothing
+                    FCategori.Close()
+                    FCategori.Dispose()
+                    FCategori = Nothing
                     txtCategory.Text = FLoading.txtcategory.Text
                     timercat2.Start()
                     category()
@@ -506,9 +506,9 @@ Partial Public Class PlayerDouble
                 End If
 
             ElseIf FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtCategory.Text = FLoading.txtcategory.Text
                 timercat2.Start()
                 category()

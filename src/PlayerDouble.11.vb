@@ -70,9 +70,9 @@ Partial Public Class PlayerDouble
             ' While the category splash is open ("2"), the key only applies the chosen category.
             ' The branch above is skipped, so no song plays.
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtCategory.Text = FLoading.txtcategory.Text
                 timercat2.Start()
                 category()
@@ -172,7 +172,7 @@ Partial Public Class PlayerDouble
             End If
 
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
+                FCategori.Close()
                 txtCategory.Text = FLoading.txtcategory.Text
                 timercat2.Start()
                 category()

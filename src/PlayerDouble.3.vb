@@ -204,7 +204,7 @@ Partial Public Class PlayerDouble
 
     Private Sub DBQueryLoad(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String)
         ' Background threads do not keep the process alive after the forms close.
-        programLoad = New Thread(AddressOf programLoadStart)
+        programLoad = New Thread(programLoadStart)
         programLoad.IsBackground = True
         programLoad.Name = "UpdateThreadLoad"
         programLoad.Start()
@@ -281,7 +281,7 @@ Partial Public Class PlayerDouble
     End Sub
 
     Private Sub DBQueryHits(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String)
-        programHits = New Thread(AddressOf programHitsStart)
+        programHits = New Thread(programHitsStart)
         programHits.IsBackground = True
         programHits.Name = "UpdateThreadHits"
         programHits.Start()
@@ -357,7 +357,7 @@ Partial Public Class PlayerDouble
     End Sub
 
     Private Sub DBQueryPopular(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String)
-        programPopular = New Thread(AddressOf programPopularStart)
+        programPopular = New Thread(programPopularStart)
         programPopular.IsBackground = True
         programPopular.Name = "UpdateThreadPopular"
         programPopular.Start()
@@ -430,7 +430,7 @@ Partial Public Class PlayerDouble
     End Sub
 
     Private Sub DBQueryNew(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String)
-        programNew = New Thread(AddressOf programNewStart)
+        programNew = New Thread(programNewStart)
         programNew.IsBackground = True
         programNew.Name = "UpdateThreadNew"
         programNew.Start()
@@ -505,7 +505,7 @@ Partial Public Class PlayerDouble
     End Sub
 
     Private Sub DBQuerySearch(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String, ByVal lcRecNo As String, ByVal lcPageSize As String)
-        programLoadSearch = New Thread(AddressOf programLoadSearchStart)
+        programLoadSearch = New Thread(programLoadSearchStart)
         programLoadSearch.IsBackground = True
         programLoadSearch.Name = "UpdateThreadSearch"
         programLoadSearch.Start()
@@ -540,7 +540,7 @@ Partial Public Class PlayerDouble
 #Region "DBQUERYSEARCHHITS"
 
     Private Sub DBQuerySearchHits(ByVal lcTextBy1 As String, ByVal lcTextBy2 As String, ByVal lcCatName As String, ByVal lcTextSearch As String, ByVal lcRecNo As String, ByVal lcPageSize As String)
-        programHitsSearch = New Thread(AddressOf programHitsSearchStart)
+        programHitsSearch = New Thread(programHitsSearchStart)
         programHitsSearch.IsBackground = True
         programHitsSearch.Name = "UpdateThreadSearchHits"
         programHitsSearch.Start()

@@ -92,16 +92,16 @@ Partial Public Class PlayerDouble
 
 
         If e.command = "category" Then kategory()
-        ' FLoading.txtcat "2" means SplashCategory is open. That branch closes and releases it,
+        ' FLoading.txtcat "2" means FCategori is open. That branch closes and releases it,
         ' and re-enables the search box first. In both branches category() runs while txtcat reads
         ' "2", and txtcat is left at "1" afterwards. txtCategory is copied to FLoading.txtcategory
         ' before category() runs; "all" uses code 1.
         If e.command = "all" Then
 
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtSearchSong.Enabled = True
                 txtSearchSong.Focus()
                 txtCategory.Text = "1"
@@ -140,9 +140,9 @@ Partial Public Class PlayerDouble
         ' japan 5, korea 6, malaysia 7, other 8.
         If e.command = "indonesia" Then
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtSearchSong.Enabled = True
                 txtSearchSong.Focus()
                 txtCategory.Text = "2"
@@ -173,9 +173,9 @@ Partial Public Class PlayerDouble
         ' Category code 3; see "indonesia".
         If e.command = "barat" Then
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtSearchSong.Enabled = True
                 txtSearchSong.Focus()
                 txtCategory.Text = "3"
@@ -206,9 +206,9 @@ Partial Public Class PlayerDouble
         ' Category code 4; see "indonesia".
         If e.command = "mandarin" Then
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtSearchSong.Enabled = True
                 txtSearchSong.Focus()
                 txtCategory.Text = "4"
@@ -239,9 +239,9 @@ Partial Public Class PlayerDouble
         ' Category code 5; see "indonesia".
         If e.command = "japan" Then
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtSearchSong.Enabled = True
                 txtSearchSong.Focus()
                 txtCategory.Text = "5"
@@ -273,9 +273,9 @@ Partial Public Class PlayerDouble
         ' Category code 6; see "indonesia".
         If e.command = "korea" Then
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtSearchSong.Enabled = True
                 txtSearchSong.Focus()
                 txtCategory.Text = "6"
@@ -306,9 +306,9 @@ Partial Public Class PlayerDouble
         ' Category code 7; see "indonesia".
         If e.command = "malaysia" Then
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtSearchSong.Enabled = True
                 txtSearchSong.Focus()
                 txtCategory.Text = "7"
@@ -340,9 +340,9 @@ Partial Public Class PlayerDouble
         ' Category code 8; see "indonesia".
         If e.command = "other" Then
             If FLoading.txtcat.Text = "2" Then
-                SplashCategory.Close()
-                SplashCategory.Dispose()
-                SplashCategory = Nothing
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
                 txtSearchSong.Enabled = True
                 txtSearchSong.Focus()
                 txtCategory.Text = "8"

@@ -20,7 +20,7 @@ Partial Public Class PlayerDouble
     ''' not depend on the working directory.
     ''' </summary>
     Dim BgFlashDualScreen As String = Application.StartupPath + "\source\animation\two_songlist"
-    Dim BgFlashDualPlaylist As String = Application.StartupPath + "\source\animation\two_playlist"
+    Friend BgFlashDualPlaylist As String = Application.StartupPath + "\source\animation\two_playlist"
     Dim BgFlashDualNew As String = Application.StartupPath + "\source\animation\two_new"
     Dim BgFlashDualPopular As String = Application.StartupPath + "\source\animation\two_popular"
     Dim BgFlashDualHits As String = Application.StartupPath + "\source\animation\two_hits"
@@ -35,7 +35,7 @@ Partial Public Class PlayerDouble
     Dim BgTransparent As String = Application.StartupPath + "\source\image\bgTransparent.png"
     Dim BgFlashPreset2 As String = Application.StartupPath + "\source\animation\effect"
 
-    Dim pbmic As String = Application.StartupPath + "\source\image\panah.png"
+    Dim pbmic As String = Application.StartupPath + "\source\image\panah.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
 
     Dim CheckPlayState As String
 

@@ -1,6 +1,6 @@
 Public Class dgvForm
 
-    Dim BgTransparent As String = Application.StartupPath & "\source\image\bgTransparent.png"
+    Dim BgTransparent As String = Application.StartupPath & "\source\image\bgTransparent.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
 
     Private Sub dgvForm_Leave(sender As Object, e As System.EventArgs) Handles Me.Leave
         Me.TopMost = True

@@ -174,7 +174,7 @@ Public Class formVideoPlayer
     Private Sub AxWMPvideo_MediaChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaChangeEvent) Handles AxWMPvideo.MediaChange
         Dim language As String
         Dim VocalStateCtrl As String
-        VocalStateCtrl = Right(FLoading.txtPathLagu1.Text, 3)
+        VocalStateCtrl = Strings.Right(FLoading.txtPathLagu1.Text, 3)
 
 
         ' Resets PlayerDouble's key display to "0" for each new song.

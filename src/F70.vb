@@ -1,0 +1,3 @@
+Public Class F70
+
+End Class

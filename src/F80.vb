@@ -1,0 +1,3 @@
+Public Class F80
+
+End Class

@@ -1,0 +1,3 @@
+Public Class F90
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FCall
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FDgv3
+
+End Class

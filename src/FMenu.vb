@@ -1,0 +1,3 @@
+Public Class FMenu
+
+End Class

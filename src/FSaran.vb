@@ -1,0 +1,3 @@
+Public Class FSaran
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FTeknisi
+
+End Class

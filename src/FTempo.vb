@@ -1,0 +1,3 @@
+Public Class FTempo
+
+End Class

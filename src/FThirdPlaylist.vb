@@ -1,0 +1,3 @@
+Public Class FThirdPlaylist
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FThirdScreen
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FTime
+
+End Class

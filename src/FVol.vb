@@ -1,0 +1,3 @@
+Public Class FVol
+
+End Class

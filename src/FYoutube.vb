@@ -1,0 +1,3 @@
+Public Class FYoutube
+
+End Class

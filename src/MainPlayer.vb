@@ -1,0 +1,3 @@
+Public Class MainPlayer
+
+End Class

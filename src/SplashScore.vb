@@ -1,0 +1,3 @@
+Public Class SplashScore
+
+End Class

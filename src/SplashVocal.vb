@@ -1,0 +1,3 @@
+Public Class SplashVocal
+
+End Class

@@ -1,0 +1,146 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+Imports MainPLayer
+
+''' <summary>
+''' The tests' one helper. Every test body runs on one UI thread, because Mono's Windows Forms
+''' and Visual Basic's default form instances (My.Forms) belong to the thread that made them.
+''' Timers fire only while a body pumps messages.
+''' </summary>
+Public Module Ui
+    Private ReadOnly work As New BlockingCollection(Of Action)()
+    Private uiThread As Thread
+
+    Public ReadOnly Property Forms As Object
+        Get
+            Return Global.MainPLayer.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public ReadOnly Property Loader As FLoading
+        Get
+            Return Global.MainPLayer.My.MyProject.Forms.FLoading
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Runs the body on the UI thread, after forgetting every form and setting of the earlier test.
+    ''' </summary>
+    Public Sub Run(ByVal body As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Thread(Sub()
+                                      Do
+                                          work.Take()()
+                                      Loop
+                                  End Sub)
+            uiThread.IsBackground = True
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.Start()
+        End If
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Using done As New ManualResetEventSlim()
+            work.Add(Sub()
+                         Try
+                             Reset()
+                             body()
+                         Catch ex As Exception
+                             failure = ExceptionDispatchInfo.Capture(ex)
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Pumps messages until the condition holds or the time is up; answers the condition.
+    ''' </summary>
+    Public Function Pump(ByVal condition As Func(Of Boolean), Optional ByVal timeoutMs As Integer = 5000) As Boolean
+        Dim clock As Stopwatch = Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            If condition() Then Return True
+            Thread.Sleep(10)
+        Loop While clock.ElapsedMilliseconds < timeoutMs
+        Return condition()
+    End Function
+
+    Public Sub Pump(ByVal milliseconds As Integer)
+        Pump(Function() False, milliseconds)
+    End Sub
+
+    Public Sub Setting(ByVal name As String, ByVal value As String)
+        Global.MainPLayer.My.MySettings.Default(name) = value
+    End Sub
+
+    Public Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Function
+
+    Public Function GetPrivate(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)
+    End Function
+
+    ''' <summary>
+    ''' Brings FLoading up (its Load) and does what the match branch of tm_check_Tick does, so the
+    ''' test begins behind the licence check: the check itself is not run.
+    ''' </summary>
+    Public Function BehindCheck() As FLoading
+        Dim f As FLoading = Loader
+        f.Show()
+        f.tm_map1.Stop()
+        SetHookMouse()
+        stopright = Not stopright
+        f.txtRoom.Text = Environment.MachineName
+        f.txtCom.Text = f.SerialPort1.PortName
+        f.GetType().GetField("Svol", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, CInt(Val(f.txtVol.Text)))
+        CallPrivate(f, "SetVol")
+        f.txttempo.Text = 1
+        f.txtcategory.Text = "1"
+        f.txtkey.Text = "1"
+        f.keynya.Text = "0"
+        f.temponya.Text = "0"
+        If f.lbl_sistem.Text = "home" Then
+            CallPrivate(f, "room")
+            f.txtIdroom.Text = Convert.ToString(f.dg_room.Rows(0).Cells(0).Value)
+            f.txtcatroom.Text = Convert.ToInt16(f.dg_room.Rows(0).Cells(1).Value)
+            f.txtQRpass.Text = Convert.ToString(f.dg_room.Rows(0).Cells(9).Value)
+            f.txtRoomCondisi.Text = Convert.ToString(f.dg_room.Rows(0).Cells(4).Value)
+            CallPrivate(f, "start_home")
+        ElseIf f.lbl_sistem.Text = "outlet" Then
+            If f.lbl_os.Text = "10" Then
+                HideStartButton()
+                HideTaskBar()
+            ElseIf f.lbl_os.Text = "7" Then
+                CreateObject("WScript.Shell").RegWrite("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\System\DisableTaskMgr", 1, "REG_DWORD")
+                HideStartButton()
+                HideTaskBar()
+            End If
+            f.tm_db.Start()
+            f.tm_memory.Start()
+            f.tm_abis_waktu.Start()
+        End If
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' Closes every form of the earlier test and drops the default instances and settings.
+    ''' </summary>
+    Private Sub Reset()
+        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            open.Dispose()
+        Next
+        For Each field As FieldInfo In Forms.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+            Dim instance As Form = TryCast(field.GetValue(Forms), Form)
+            If instance IsNot Nothing Then
+                instance.Dispose()
+                field.SetValue(Forms, Nothing)
+            End If
+        Next
+        Global.MainPLayer.My.MySettings.Default.Reload()
+    End Sub
+End Module
