@@ -3,6 +3,7 @@ Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
 Imports MainPLayer
+Imports MySql.Data.MySqlClient
 
 ''' <summary>
 ''' The tests' one helper. Every test body runs on one UI thread, because Mono's Windows Forms
@@ -10,6 +11,9 @@ Imports MainPLayer
 ''' Timers fire only while a body pumps messages.
 ''' </summary>
 Public Module Ui
+    Public Const Db1 As String = "db_torsatra"
+    Public Const Db2 As String = "db_karaoke"
+
     Private ReadOnly work As New BlockingCollection(Of Action)()
     Private uiThread As Thread
 
@@ -26,9 +30,20 @@ Public Module Ui
     End Property
 
     ''' <summary>
-    ''' Runs the body on the UI thread, after forgetting every form and setting of the earlier test.
+    ''' Runs the body on the UI thread, after forgetting every form, setting and table row of the
+    ''' earlier test.
     ''' </summary>
     Public Sub Run(ByVal body As Action)
+        OnUiThread(Sub()
+                       Reset()
+                       body()
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the body on the UI thread as it is, with no reset (a child process's scenario).
+    ''' </summary>
+    Public Sub OnUiThread(ByVal body As Action)
         If uiThread Is Nothing Then
             uiThread = New Thread(Sub()
                                       Do
@@ -43,7 +58,6 @@ Public Module Ui
         Using done As New ManualResetEventSlim()
             work.Add(Sub()
                          Try
-                             Reset()
                              body()
                          Catch ex As Exception
                              failure = ExceptionDispatchInfo.Capture(ex)
@@ -128,7 +142,8 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' Closes every form of the earlier test and drops the default instances and settings.
+    ''' Closes every form of the earlier test, drops the default instances and settings, and
+    ''' empties the tables that tests fill.
     ''' </summary>
     Private Sub Reset()
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -142,5 +157,79 @@ Public Module Ui
             End If
         Next
         Global.MainPLayer.My.MySettings.Default.Reload()
+        For Each table As String In {"t_room", "t_playlist", "t_lagu", "t_movie", "t_category", "t_pmember"}
+            Sql(Db1, "DELETE FROM " & table)
+        Next
+        For Each table As String In {"mst_trxroom", "mst_runtext", "mst_member", "t_call_waiter"}
+            Sql(Db2, "DELETE FROM " & table)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs a statement on the database; the values are the parameters @p0, @p1 and so on.
+    ''' </summary>
+    Public Sub Sql(ByVal database As String, ByVal text As String, ParamArray values() As Object)
+        Query(database, text, values).Dispose()
+    End Sub
+
+    Public Function Scalar(ByVal database As String, ByVal text As String, ParamArray values() As Object) As Object
+        Using result As DataTable = Query(database, text, values)
+            Return If(result.Rows.Count = 0, Nothing, result.Rows(0)(0))
+        End Using
+    End Function
+
+    Public Function Query(ByVal database As String, ByVal text As String, ParamArray values() As Object) As DataTable
+        Using connection As New MySqlConnection("server=localhost;User Id=karaoke;password=YOUR_DB_PASSWORD;database=" & database)
+            Using command As New MySqlCommand(text, connection)
+                For i As Integer = 0 To values.Length - 1
+                    command.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                connection.Open()
+                Dim result As New DataTable()
+                result.Load(command.ExecuteReader())
+                Return result
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' This machine's room row in t_room (room_id 1, category 2) in the given condition.
+    ''' </summary>
+    Public Sub AddRoom(ByVal condition As String)
+        Sql(Db1, "INSERT INTO t_room (room_id, room_cat, room_name, room_condition) VALUES (1, 2, @p0, @p1)", Environment.MachineName, condition)
+    End Sub
+
+    ''' <summary>
+    ''' A song of silence on the share \\localhost\lagu (the folder /localhost/lagu), listed in
+    ''' t_lagu; answers its lagu_id.
+    ''' </summary>
+    Public Function AddSong(ByVal title As String, ByVal singer As String, ByVal path As String, Optional ByVal seconds As Double = 2, Optional ByVal vocal As String = "ST") As Integer
+        WriteWav("/localhost/lagu" & path.Replace("\"c, "/"c), seconds)
+        Sql(Db1, "INSERT INTO t_lagu (title1, singer1, path, vocal) VALUES (@p0, @p1, @p2, @p3)", title, singer, path, vocal)
+        Return CInt(Scalar(Db1, "SELECT MAX(lagu_id) FROM t_lagu"))
+    End Function
+
+    ''' <summary>
+    ''' A silent 8 kHz mono WAV file of the given length.
+    ''' </summary>
+    Public Sub WriteWav(ByVal file As String, ByVal seconds As Double)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        Dim rate As Integer = 8000
+        Dim size As Integer = CInt(rate * seconds)
+        Using writer As New IO.BinaryWriter(IO.File.Create(file))
+            writer.Write(Text.Encoding.ASCII.GetBytes("RIFF"))
+            writer.Write(36 + size)
+            writer.Write(Text.Encoding.ASCII.GetBytes("WAVEfmt "))
+            writer.Write(16)
+            writer.Write(CShort(1))
+            writer.Write(CShort(1))
+            writer.Write(rate)
+            writer.Write(rate)
+            writer.Write(CShort(1))
+            writer.Write(CShort(8))
+            writer.Write(Text.Encoding.ASCII.GetBytes("data"))
+            writer.Write(size)
+            writer.Write(New Byte(size - 1) {})
+        End Using
     End Sub
 End Module
