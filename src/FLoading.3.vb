@@ -201,7 +201,7 @@ Partial Public Class FLoading
 
                             PlayerBody.kirim_lagu()
                             PlayerSingle.txtLblNowPlaying.Text = PlayerBody.dgvPlayList.Rows(0).Cells(1).Value
-                            txt_vocal.Text = PlayerBody.dgvPlayList.Rows(0).Cells(3).Value
+                            txt_vocal.Text = PlayerBody.dgvPlayList.Rows(0).Cells(4).Value
                             del_playlist()
                         End If
                     End If
@@ -213,7 +213,7 @@ Partial Public Class FLoading
                             txt_kirimlagu.Text = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
                             PlayerDouble.kirim_lagu()
                             formVideoPlayer.txtLblNowPlaying2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
-                            txt_vocal.Text = PlayerBody.dgvPlayList.Rows(0).Cells(3).Value
+                            txt_vocal.Text = FDgv3.dgvPlayList.Rows(0).Cells(4).Value
                             del_playlist()
                             If txtScreen.Text = 3 Then
                                 playlist_id.Text = FThirdPlaylist.dgvPlayList.Rows(0).Cells(9).Value
@@ -365,7 +365,7 @@ Partial Public Class FLoading
             ' Clearing the command and song id makes each remote command run once. This line is
             ' inside the Try, so if a handler throws, the row is not cleared and the same code is
             ' read again on the next call.
-            SQL = "UPDATE t_room SET id_remote = '', lagu_id = '' WHERE room_id = '" & txtIdroom.Text & "'"
+            SQL = "UPDATE t_room SET id_remote = 0, lagu_id = 0 WHERE room_id = '" & txtIdroom.Text & "'"
             ExecuteNonQuery(SQL)
         Catch ex As Exception
 

@@ -95,7 +95,30 @@ Partial Public Class FLoading
     Friend Sub blackbox_mate()
     End Sub
 
+    ''' <summary>
+    ''' Keeps this room's QR password (t_room.qr_pass, "0" for none): an active room gets a new one
+    ''' where it has none, and a room that closes drops it, so an old pairing stops working.
+    ''' </summary>
     Friend Sub qcard()
+        Dim password As String = "0"
+        If txtRoomCondisi.Text = "active" Then
+            password = txtQRpass.Text
+            If password = "0" Then
+                Dim bytes(3) As Byte
+                Security.Cryptography.RandomNumberGenerator.Create().GetBytes(bytes)
+                password = (BitConverter.ToUInt32(bytes, 0) Mod 900000UI + 100000UI).ToString()
+            End If
+        End If
+        If password <> txtQRpass.Text Then
+            Using connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text)
+                Dim command As New MySqlCommand("UPDATE t_room SET qr_pass = @pass WHERE room_id = @room", connection)
+                command.Parameters.AddWithValue("@pass", password)
+                command.Parameters.AddWithValue("@room", txtIdroom.Text)
+                connection.Open()
+                command.ExecuteNonQuery()
+            End Using
+            txtQRpass.Text = password
+        End If
     End Sub
 
     Private Sub restart()
