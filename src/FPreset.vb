@@ -32,6 +32,7 @@ Public Class FPreset
                 PlayerDouble.Enabled = True
                 FDgv3.TopMost = True
             End If
+            FLoading.txtpreset_form.Text = "1"
             Me.Close()
             Me.Dispose()
         Catch ex As Exception
