@@ -130,3 +130,11 @@ CREATE TABLE IF NOT EXISTS t_call_waiter (
   panggilan   INT          NOT NULL DEFAULT 1,   -- 2 calls the technician
   created_at  TIMESTAMP    NOT NULL DEFAULT CURRENT_TIMESTAMP
 );
+
+-- A guest's suggestion typed in FSaran, with the room's name (the computer's name).
+CREATE TABLE IF NOT EXISTS t_saran (
+  id          INT          NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  room_name   VARCHAR(64)  NOT NULL,
+  saran       VARCHAR(255) NOT NULL DEFAULT '',
+  created_at  TIMESTAMP    NOT NULL DEFAULT CURRENT_TIMESTAMP
+);

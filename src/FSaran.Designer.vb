@@ -28,20 +28,26 @@ Partial Class FSaran
         '
         'txtsaran
         '
+        Me.txtsaran.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.txtsaran.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtsaran.Location = New System.Drawing.Point(40, 160)
+        Me.txtsaran.MaxLength = 255
         Me.txtsaran.Name = "txtsaran"
+        Me.txtsaran.Size = New System.Drawing.Size(560, 31)
         Me.txtsaran.TabIndex = 0
         '
         'FSaran
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(300, 150)
+        Me.ClientSize = New System.Drawing.Size(640, 360)
         Me.Controls.Add(Me.txtsaran)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "FSaran"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.TopMost = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
