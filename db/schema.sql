@@ -98,6 +98,16 @@ CREATE TABLE IF NOT EXISTS t_pmember (
   KEY ix_member (id_member)
 );
 
+-- One row per song played (not movies), for the royalty count.
+CREATE TABLE IF NOT EXISTS t_royalti (
+  royalti_id  INT          NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  lagu_id     INT          NOT NULL,
+  room_id     INT          NOT NULL,
+  path        VARCHAR(255) NOT NULL DEFAULT '',
+  play_time   DATETIME     NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  KEY ix_lagu (lagu_id)
+);
+
 INSERT INTO t_setup (brand, outlet, ipserver_1, ipserver_2)
 SELECT 'Att', 'KARAOKE', 'localhost', 'localhost' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM t_setup);
 
