@@ -27,6 +27,7 @@ Partial Public Class PlayerBody
             Case Keys.F2 : Me.Enabled = False : FYoutube.Show() : Shell("C:\Program Files\Google\Chrome\Application\chrome_proxy.exe --start-fullscreen --profile-directory=Default --app-id=agimnkijcaahngcdmfeangaknmldooml") : tm_close.Start()
             Case Keys.F3
                 If FLoading.lbl_sistem.Text = "outlet" Then
+                    movie()
                 End If
             Case Keys.F4
 

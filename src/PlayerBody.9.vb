@@ -337,6 +337,8 @@ Partial Public Class PlayerBody
                     ' carries over to the next track.
                     PlayerSingle.trbPitchDisplay.Value = 0
                     PlayerSingle.txtPitchDisplay.Text = "1.0"
+                    ' Set before k_play, which shows "No Song" when neither share has the file.
+                    lblNowPlaying.Text = strsQuery
                     k_player.k_play(penyanyi, strsQuery, NextSongs, selext, vocalstate, channeloffs, selTipe, SongID)
                     ' The grid is reloaded after k_play so the queue shown matches the stored
                     ' playlist.
@@ -352,7 +354,6 @@ Partial Public Class PlayerBody
                         PlayerSingle.txtLblNextSongs.Text = "No Song"
                     End If
                 End If
-                lblNowPlaying.Text = strsQuery
 
             Else
                 ' With an empty queue, the flags are corrected only if the player is actually
@@ -587,7 +588,7 @@ Partial Public Class PlayerBody
         ' in Play().
         PlayerSingle.trbPitchDisplay.Value = 0
         FLoading.txtkey.Text = "1"
-        PlayerSingle.trbPitchDisplay.Text = "1.0"
+        PlayerSingle.txtPitchDisplay.Text = "1.0"
         FLoading.txttempo.Text = "1"
         PlayerSingle.acc.API.Tempo = 1
 
