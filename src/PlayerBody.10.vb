@@ -24,7 +24,7 @@ Partial Public Class PlayerBody
                 ' Paging up is skipped when the cursor is already on the first row.
                 If dgvSongList.CurrentCell.RowIndex > 0 Then
                     ' The column index is kept, so only the row changes.
-                    dgvSongList.CurrentCell = dgvSongList.Item(dgvSongList.CurrentCell.ColumnIndex, dgvSongList.CurrentCell.RowIndex - 9)
+                    dgvSongList.CurrentCell = dgvSongList.Item(dgvSongList.CurrentCell.ColumnIndex, Math.Max(dgvSongList.CurrentCell.RowIndex - 9, 0))
                 End If
             Catch ex As Exception
 
@@ -32,7 +32,7 @@ Partial Public Class PlayerBody
         ElseIf txtPnlSongPlay.Text = "playlist" And FLoading.txtcat.Text = "1" And FLoading.txtpreset_form.Text = "1" Then
             Try
                 If dgvPlayList.CurrentCell.RowIndex > 0 Then
-                    dgvPlayList.CurrentCell = dgvPlayList.Item(dgvPlayList.CurrentCell.ColumnIndex, dgvPlayList.CurrentCell.RowIndex - 9)
+                    dgvPlayList.CurrentCell = dgvPlayList.Item(dgvPlayList.CurrentCell.ColumnIndex, Math.Max(dgvPlayList.CurrentCell.RowIndex - 9, 0))
                 End If
             Catch ex As Exception
 
@@ -40,7 +40,7 @@ Partial Public Class PlayerBody
         ElseIf txtPnlSongPlay.Text = "hitlist" And FLoading.txtcat.Text = "1" And FLoading.txtpreset_form.Text = "1" Then
             Try
                 If dgvSongList.CurrentCell.RowIndex > 0 Then
-                    dgvSongList.CurrentCell = dgvSongList.Item(dgvSongList.CurrentCell.ColumnIndex, dgvSongList.CurrentCell.RowIndex - 9)
+                    dgvSongList.CurrentCell = dgvSongList.Item(dgvSongList.CurrentCell.ColumnIndex, Math.Max(dgvSongList.CurrentCell.RowIndex - 9, 0))
                 End If
             Catch ex As Exception
 
@@ -48,7 +48,7 @@ Partial Public Class PlayerBody
         ElseIf txtPnlSongPlay.Text = "popularlist" And FLoading.txtcat.Text = "1" And FLoading.txtpreset_form.Text = "1" Then
             Try
                 If dgvSongList.CurrentCell.RowIndex > 0 Then
-                    dgvSongList.CurrentCell = dgvSongList.Item(dgvSongList.CurrentCell.ColumnIndex, dgvSongList.CurrentCell.RowIndex - 9)
+                    dgvSongList.CurrentCell = dgvSongList.Item(dgvSongList.CurrentCell.ColumnIndex, Math.Max(dgvSongList.CurrentCell.RowIndex - 9, 0))
                 End If
             Catch ex As Exception
 
@@ -56,7 +56,7 @@ Partial Public Class PlayerBody
         ElseIf txtPnlSongPlay.Text = "newlist" And FLoading.txtcat.Text = "1" And FLoading.txtpreset_form.Text = "1" Then
             Try
                 If dgvSongList.CurrentCell.RowIndex > 0 Then
-                    dgvSongList.CurrentCell = dgvSongList.Item(dgvSongList.CurrentCell.ColumnIndex, dgvSongList.CurrentCell.RowIndex - 9)
+                    dgvSongList.CurrentCell = dgvSongList.Item(dgvSongList.CurrentCell.ColumnIndex, Math.Max(dgvSongList.CurrentCell.RowIndex - 9, 0))
                 End If
             Catch ex As Exception
 
@@ -64,7 +64,7 @@ Partial Public Class PlayerBody
         ElseIf txtPnlSongPlay.Text = "movielist" And FLoading.txtcat.Text = "1" And FLoading.txtpreset_form.Text = "1" Then
             Try
                 If dgvMovieList.CurrentCell.RowIndex > 0 Then
-                    dgvMovieList.CurrentCell = dgvMovieList.Item(dgvMovieList.CurrentCell.ColumnIndex, dgvMovieList.CurrentCell.RowIndex - 9)
+                    dgvMovieList.CurrentCell = dgvMovieList.Item(dgvMovieList.CurrentCell.ColumnIndex, Math.Max(dgvMovieList.CurrentCell.RowIndex - 9, 0))
                 End If
             Catch ex As Exception
 

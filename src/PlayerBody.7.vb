@@ -137,6 +137,7 @@ Partial Public Class PlayerBody
         PlayerSingle.acc.API.Tempo = str
         ' The text keeps the tempo the player reports back, not the computed value.
         str = PlayerSingle.acc.API.Tempo
+        FLoading.txttempo.Text = str
         If Val(FLoading.txttempo.Text) <= 0.75 Then
             FLoading.txttempo.Text = 0.75
             FTempo.txt_tempo.Text = "-5"
@@ -171,7 +172,6 @@ Partial Public Class PlayerBody
             FLoading.txttempo.Text = 2
             FTempo.txt_tempo.Text = "5"
         End If
-        FLoading.txttempo.Text = str
 
     End Sub
     Private Sub tempo_down()
@@ -190,6 +190,7 @@ Partial Public Class PlayerBody
             End If
             PlayerSingle.acc.API.Tempo = str
             str = PlayerSingle.acc.API.Tempo
+            FLoading.txttempo.Text = str
             If Val(FLoading.txttempo.Text) <= 0.75 Then
                 FLoading.txttempo.Text = 0.75
                 FTempo.txt_tempo.Text = "-5"
@@ -224,7 +225,6 @@ Partial Public Class PlayerBody
                 FLoading.txttempo.Text = 2
                 FTempo.txt_tempo.Text = "5"
             End If
-            FLoading.txttempo.Text = str
         Catch ex As Exception
 
         End Try

@@ -35,7 +35,7 @@ Public Class PlayerCls
                     ' carry over.
                     PlayerSingle.trbPitchDisplay.Value = 0
                     FLoading.txtkey.Text = "1"
-                    PlayerSingle.trbPitchDisplay.Text = "1.0"
+                    PlayerSingle.txtPitchDisplay.Text = "1.0"
                     FLoading.txttempo.Text = "1"
                     PlayerSingle.acc.API.Tempo = 1.0F
                     PlayerSingle.wmpKaraoke.URL = FLoading.txtPathLagu1.Text
@@ -72,7 +72,7 @@ Public Class PlayerCls
                     ' it.
                     PlayerSingle.trbPitchDisplay.Value = 0
                     FLoading.txtkey.Text = "1"
-                    PlayerSingle.trbPitchDisplay.Text = "1.0"
+                    PlayerSingle.txtPitchDisplay.Text = "1.0"
                     FLoading.txttempo.Text = "1"
                     PlayerSingle.acc.API.Tempo = 1.0F
 

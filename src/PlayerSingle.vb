@@ -490,9 +490,9 @@ Public Class PlayerSingle
                             F90.TopMost = True
                         End If
                     End If
+                    TimerNilai.Start()
+                    FLoading.lbl_score.Text = 1
                 End If
-                TimerNilai.Start()
-                FLoading.lbl_score.Text = 1
             ElseIf scorestatus = False Then
                 NextSongTimer.Start()
             End If
