@@ -3,34 +3,6 @@ Imports MainPLayer
 
 Public Class PopupTests
 
-    ''' <summary>
-    ''' The players of screen 1 up as FLoading.4's "active" branch brings them (the room's polling
-    ''' is stopped, so nothing but the test moves the forms).
-    ''' </summary>
-    Private Shared Function Screen1() As PlayerBody
-        Dim f As FLoading = BehindCheck()
-        f.tm_db.Stop()
-        Dim body As PlayerBody = Global.MainPLayer.My.MyProject.Forms.PlayerBody
-        body.Show()
-        body.Visible = True
-        f.Hide()
-        body.Activate()
-        body.TimerMainForm.Start()
-        Global.MainPLayer.My.MyProject.Forms.PlayerSingle.NextSongTimer.Start()
-        Global.MainPLayer.My.MyProject.Forms.PlayerSingle.TimerDuration.Start()
-        Global.MainPLayer.My.MyProject.Forms.PlayerSingle.TimerNilai.Start()
-        body.Activate()
-        Return body
-    End Function
-
-    Private Shared Sub Key(ByVal f As Form, ByVal k As Keys)
-        CallPrivate(f, f.GetType().Name & "_KeyDown", f, New KeyEventArgs(k))
-    End Sub
-
-    Private Shared Function Open(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
-    End Function
-
     <Fact>
     Public Sub TheSplashesShowTheNewStateAndEnableThePlayerWhenTheyCloseThemselves()
         Ui.Run(Sub()
@@ -112,7 +84,6 @@ Public Class PopupTests
     <Fact>
     Public Sub TheSuggestionIsStoredWithTheRoomNameAndThePlayerEnabledAgain()
         Ui.Run(Sub()
-                   Sql(Db2, "DELETE FROM t_saran")
                    Dim body As PlayerBody = Screen1()
                    Key(body, Keys.Control Or Keys.L)
                    Dim saran As FSaran = Open(Of FSaran)()
@@ -187,21 +158,6 @@ Public Class PopupTests
                    Assert.True(closing.IsDisposed And body.Enabled)
                End Sub)
     End Sub
-
-    ''' <summary>
-    ''' The players of screen 2 up as FLoading.4's "active" branch brings them.
-    ''' </summary>
-    Private Shared Function Screen2() As PlayerDouble
-        Setting("screentype", "2")
-        Dim f As FLoading = BehindCheck()
-        f.tm_db.Stop()
-        Dim player As PlayerDouble = Global.MainPLayer.My.MyProject.Forms.PlayerDouble
-        player.Show()
-        player.Visible = True
-        f.Hide()
-        player.Activate()
-        Return player
-    End Function
 
     <Fact>
     Public Sub TheMenuTechnicianAndTempoOpenFromTheSecondScreensFlash()

@@ -7,37 +7,11 @@ Imports WMPLib
 ''' </summary>
 Public Class SongTests
 
-    ''' <summary>
-    ''' Brings screen 1 up behind the licence check for room 1, the way the "active" screen-1 branch
-    ''' of FLoading's tm_db_Tick does (FLoading.4.vb). The room poll is stopped: this does its work.
-    ''' </summary>
-    Friend Shared Function ScreenOne() As PlayerBody
-        Dim f As FLoading = BehindCheck()
-        f.tm_db.Stop()
-        f.txtIdroom.Text = "1"
-        f.txtRoomCondisi.Text = "active"
-        Dim body As PlayerBody = Global.MainPLayer.My.MyProject.Forms.PlayerBody
-        body.Show()
-        body.Visible = True
-        f.Hide()
-        body.Activate()
-        body.TimerMainForm.Start()
-        Video.NextSongTimer.Start()
-        Video.TimerDuration.Start()
-        Video.TimerNilai.Start()
-        body.Activate()
-        Return body
-    End Function
-
     Friend Shared ReadOnly Property Video As PlayerSingle
         Get
             Return Global.MainPLayer.My.MyProject.Forms.PlayerSingle
         End Get
     End Property
-
-    Friend Shared Sub Press(ByVal body As PlayerBody, ByVal keys As Keys)
-        CallPrivate(body, "PlayerBody_KeyDown", body, New KeyEventArgs(keys))
-    End Sub
 
     ''' <summary>
     ''' The titles (cell 1) of a grid's rows, top first.
@@ -50,7 +24,7 @@ Public Class SongTests
     ''' Plays the song on the selected row now (F10 in layout 1) and waits until it plays.
     ''' </summary>
     Friend Shared Sub PlayNow(ByVal body As PlayerBody)
-        Press(body, Keys.F10)
+        Key(body, Keys.F10)
         Assert.True(Pump(Function() Video.wmpKaraoke.playState = WMPPlayState.wmppsPlaying))
     End Sub
 
@@ -62,24 +36,24 @@ Public Class SongTests
                    AddSong("Yesterday", "Beatles", "\pop\yesterday.wav")
                    Sql(Db1, "UPDATE t_lagu SET popular = 9 WHERE lagu_id = @p0", lonely)
                    Sql(Db1, "UPDATE t_lagu SET popular = 5 WHERE lagu_id = @p0", love)
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Dim backdrop As BackgroundPlayer = Global.MainPLayer.My.MyProject.Forms.BackgroundPlayer
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 3))
 
                    Dim picture As System.Drawing.Image = backdrop.BackgroundImage
-                   Press(body, Keys.Control Or Keys.D)
+                   Key(body, Keys.Control Or Keys.D)
                    Assert.True(Pump(Function() Titles(body.dgvSongList).SequenceEqual({"Yesterday", "Lonely", "Love Song"})))
                    Assert.Equal("newlist", backdrop.txtBgName.Text)
                    Assert.NotSame(picture, backdrop.BackgroundImage)
 
                    picture = backdrop.BackgroundImage
-                   Press(body, Keys.Control Or Keys.E)
+                   Key(body, Keys.Control Or Keys.E)
                    Assert.True(Pump(Function() Titles(body.dgvSongList).SequenceEqual({"Lonely", "Love Song", "Yesterday"})))
                    Assert.Equal("popularlist", backdrop.txtBgName.Text)
                    Assert.NotSame(picture, backdrop.BackgroundImage)
 
                    picture = backdrop.BackgroundImage
-                   Press(body, Keys.F1)
+                   Key(body, Keys.F1)
                    Assert.True(Pump(Function() Titles(body.dgvSongList).SequenceEqual({"Love Song", "Lonely", "Yesterday"})))
                    Assert.Equal("songlist", backdrop.txtBgName.Text)
                    Assert.NotSame(picture, backdrop.BackgroundImage)
@@ -94,15 +68,15 @@ Public Class SongTests
                    AddSong("Love Song", "Adele", "\pop\love.wav")
                    AddSong("My Love", "Westlife", "\pop\mylove.wav")
                    AddSong("Angel", "Lonestar", "\pop\angel.wav")
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 4))
 
-                   Press(body, Keys.Control Or Keys.S)
+                   Key(body, Keys.Control Or Keys.S)
                    body.txtSearchSong.Text = "Lo"
                    Assert.True(Pump(Function() Titles(body.dgvSongList).SequenceEqual({"Love Song", "Lonely"})))
 
                    Loader.lbl_remote.Text = "2"
-                   Press(body, Keys.Control Or Keys.O)
+                   Key(body, Keys.Control Or Keys.O)
                    Assert.True(Pump(Function() Titles(body.dgvSongList).SequenceEqual({"Angel"})))
                    Assert.True(body.pbArtist.Visible)
                End Sub)
@@ -111,19 +85,18 @@ Public Class SongTests
     <Fact>
     Public Sub F3ListsTheMoviesAndEnterPlaysOneUncounted()
         Ui.Run(Sub()
-                   Sql(Db1, "DELETE FROM t_royalti")
                    WriteWav("/localhost/lagu/movie/intro.wav", 30)
                    Sql(Db1, "INSERT INTO t_movie (title, artist, path) VALUES ('Intro', 'Band', @p0)", "\movie\intro.wav")
                    AddSong("Lonely", "Akon", "\pop\lonely.wav")
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
 
-                   Press(body, Keys.F3)
+                   Key(body, Keys.F3)
                    Assert.True(Pump(Function() body.dgvMovieList.RowCount = 1))
                    Assert.True(body.pnlMovieList.Visible)
                    Assert.Equal("Intro", body.dgvMovieList.Rows(0).Cells(0).Value)
                    Assert.Equal("movielist", Global.MainPLayer.My.MyProject.Forms.BackgroundPlayer.txtBgName.Text)
 
-                   Press(body, Keys.Enter)
+                   Key(body, Keys.Enter)
                    Assert.True(Pump(Function() Video.wmpKaraoke.playState = WMPPlayState.wmppsPlaying))
                    Assert.Equal("\\localhost\lagu\movie\intro.wav", Video.wmpKaraoke.URL)
                    Assert.Equal(0L, Scalar(Db1, "SELECT COUNT(*) FROM t_royalti"))
@@ -136,10 +109,10 @@ Public Class SongTests
                    Sql(Db1, "INSERT INTO t_category (cat_id, cat_name) VALUES (1, 'ALL'), (2, 'INDONESIA'), (3, 'BARAT')")
                    Sql(Db1, "UPDATE t_lagu SET category = 2 WHERE lagu_id = @p0", AddSong("Kangen", "Dewa", "\id\kangen.wav"))
                    Sql(Db1, "UPDATE t_lagu SET category = 3 WHERE lagu_id = @p0", AddSong("Hello", "Adele", "\pop\hello.wav"))
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 2))
 
-                   Press(body, Keys.Control Or Keys.I)
+                   Key(body, Keys.Control Or Keys.I)
                    Dim picker As FCategori = Global.MainPLayer.My.MyProject.Forms.FCategori
                    Assert.Equal({"ALL", "INDONESIA", "BARAT"}, Titles(picker.dgvcategori))
                    Assert.False(body.Enabled)
@@ -153,11 +126,11 @@ Public Class SongTests
                    ' Layout 2 opens the picker with Ctrl+L; Left steps the category while it is open
                    ' and Enter on the player closes it and applies the category.
                    Loader.lbl_remote.Text = "2"
-                   Press(body, Keys.Control Or Keys.L)
+                   Key(body, Keys.Control Or Keys.L)
                    picker = Global.MainPLayer.My.MyProject.Forms.FCategori
                    Assert.Equal("2", Loader.txtcat.Text)
-                   Press(body, Keys.Left)
-                   Press(body, Keys.Enter)
+                   Key(body, Keys.Left)
+                   Key(body, Keys.Enter)
                    Assert.True(Pump(Function() Titles(body.dgvSongList).SequenceEqual({"Kangen"})))
                    Assert.True(picker.IsDisposed)
                    Assert.Equal("1", Loader.txtcat.Text)
@@ -171,20 +144,20 @@ Public Class SongTests
                    AddSong("Love Song", "Adele", "\pop\love.wav", 30)
                    AddSong("Lonely", "Akon", "\pop\lonely.wav", 30)
                    AddSong("Yesterday", "Beatles", "\pop\yesterday.wav", 30)
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 3))
 
                    PlayNow(body)
                    Assert.Equal("\\localhost\lagu\pop\love.wav", Video.wmpKaraoke.URL)
                    Assert.Equal("Love Song", body.lblNowPlaying.Text)
                    Assert.Equal("No Song", body.lblNextSong.Text)
-                   Press(body, Keys.Down)
-                   Press(body, Keys.Enter)
+                   Key(body, Keys.Down)
+                   Key(body, Keys.Enter)
                    Assert.Equal("Lonely", body.lblNextSong.Text)
 
                    Loader.lbl_remote.Text = "2"
-                   Press(body, Keys.Down)
-                   Press(body, Keys.Control Or Keys.Q)
+                   Key(body, Keys.Down)
+                   Key(body, Keys.Control Or Keys.Q)
                    Assert.True(Pump(Function() Video.wmpKaraoke.URL.EndsWith("yesterday.wav") And Video.wmpKaraoke.playState = WMPPlayState.wmppsPlaying))
                    Assert.Equal("Yesterday", body.lblNowPlaying.Text)
                    Assert.Equal("Lonely", body.lblNextSong.Text)
@@ -195,19 +168,19 @@ Public Class SongTests
     Public Sub PauseKeyPausesAndResumes()
         Ui.Run(Sub()
                    AddSong("Love Song", "Adele", "\pop\love.wav", 30)
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 1))
                    PlayNow(body)
 
-                   Press(body, Keys.Home)
+                   Key(body, Keys.Home)
                    Assert.True(Pump(Function() Video.wmpKaraoke.playState = WMPPlayState.wmppsPaused))
-                   Press(body, Keys.Home)
+                   Key(body, Keys.Home)
                    Assert.True(Pump(Function() Video.wmpKaraoke.playState = WMPPlayState.wmppsPlaying))
 
                    Loader.lbl_remote.Text = "2"
-                   Press(body, Keys.Control Or Keys.U)
+                   Key(body, Keys.Control Or Keys.U)
                    Assert.True(Pump(Function() Video.wmpKaraoke.playState = WMPPlayState.wmppsPaused))
-                   Press(body, Keys.Control Or Keys.U)
+                   Key(body, Keys.Control Or Keys.U)
                    Assert.True(Pump(Function() Video.wmpKaraoke.playState = WMPPlayState.wmppsPlaying))
                End Sub)
     End Sub
@@ -217,20 +190,20 @@ Public Class SongTests
         Ui.Run(Sub()
                    AddSong("Love Song", "Adele", "\pop\love.wav", 30)
                    AddSong("Lonely", "Akon", "\pop\lonely.wav", 30)
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 2))
                    PlayNow(body)
-                   Press(body, Keys.Down)
-                   Press(body, Keys.Enter)
+                   Key(body, Keys.Down)
+                   Key(body, Keys.Enter)
 
-                   Press(body, Keys.End)
+                   Key(body, Keys.End)
                    Assert.True(Pump(Function() Video.wmpKaraoke.URL.EndsWith("lonely.wav") And Video.wmpKaraoke.playState = WMPPlayState.wmppsPlaying))
                    Assert.Equal(0, body.dgvPlayList.RowCount)
                    Assert.Equal(0L, Scalar(Db1, "SELECT COUNT(*) FROM t_playlist"))
                    Assert.Equal("No Song", body.lblNextSong.Text)
 
                    Loader.lbl_remote.Text = "2"
-                   Press(body, Keys.Control Or Keys.P)
+                   Key(body, Keys.Control Or Keys.P)
                    Assert.True(Pump(Function() Video.wmpKaraoke.playState = WMPPlayState.wmppsStopped))
                    Assert.Equal("No Song", body.lblNowPlaying.Text)
                End Sub)
@@ -240,27 +213,27 @@ Public Class SongTests
     Public Sub SeekKeysMoveFiveSecondsAndRestartGoesToTheStart()
         Ui.Run(Sub()
                    AddSong("Love Song", "Adele", "\pop\love.wav", 60)
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 1))
                    PlayNow(body)
-                   Press(body, Keys.Home)
+                   Key(body, Keys.Home)
                    Assert.True(Pump(Function() Video.wmpKaraoke.playState = WMPPlayState.wmppsPaused))
                    Dim at As Double = Video.wmpKaraoke.Ctlcontrols.currentPosition
 
-                   Press(body, Keys.Alt Or Keys.M)
-                   Press(body, Keys.Alt Or Keys.M)
+                   Key(body, Keys.Alt Or Keys.M)
+                   Key(body, Keys.Alt Or Keys.M)
                    Assert.Equal(at + 10, Video.wmpKaraoke.Ctlcontrols.currentPosition, 3)
-                   Press(body, Keys.Alt Or Keys.N)
+                   Key(body, Keys.Alt Or Keys.N)
                    Assert.Equal(at + 5, Video.wmpKaraoke.Ctlcontrols.currentPosition, 3)
-                   Press(body, Keys.Alt Or Keys.O)
+                   Key(body, Keys.Alt Or Keys.O)
                    Assert.Equal(0.0, Video.wmpKaraoke.Ctlcontrols.currentPosition)
 
                    Loader.lbl_remote.Text = "2"
-                   Press(body, Keys.Alt Or Keys.L)
-                   Press(body, Keys.Alt Or Keys.L)
-                   Press(body, Keys.Alt Or Keys.M)
+                   Key(body, Keys.Alt Or Keys.L)
+                   Key(body, Keys.Alt Or Keys.L)
+                   Key(body, Keys.Alt Or Keys.M)
                    Assert.Equal(5.0, Video.wmpKaraoke.Ctlcontrols.currentPosition)
-                   Press(body, Keys.Alt Or Keys.N)
+                   Key(body, Keys.Alt Or Keys.N)
                    Assert.Equal(0.0, Video.wmpKaraoke.Ctlcontrols.currentPosition)
                End Sub)
     End Sub
@@ -268,10 +241,9 @@ Public Class SongTests
     <Fact>
     Public Sub APlayedSongCountsAsPopularAndLeavesARoyaltyRecord()
         Ui.Run(Sub()
-                   Sql(Db1, "DELETE FROM t_royalti")
                    Dim love As Integer = AddSong("Love Song", "Adele", "\pop\love.wav", 30)
                    Sql(Db1, "UPDATE t_lagu SET popular = 4 WHERE lagu_id = @p0", love)
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 1))
                    PlayNow(body)
 
@@ -292,15 +264,15 @@ Public Class SongTests
                    AddSong("Lonely", "Akon", "\pop\lonely.wav", 30)
                    AddSong("Yesterday", "Beatles", "\pop\yesterday.wav", 30)
                    IO.File.Delete("/localhost/lagu/pop/lonely.wav")
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 3))
                    Dim shown As New List(Of String)
                    AddHandler body.lblNowPlaying.TextChanged, Sub() shown.Add(body.lblNowPlaying.Text)
                    PlayNow(body)
-                   Press(body, Keys.Down)
-                   Press(body, Keys.Enter)
-                   Press(body, Keys.Down)
-                   Press(body, Keys.Enter)
+                   Key(body, Keys.Down)
+                   Key(body, Keys.Enter)
+                   Key(body, Keys.Down)
+                   Key(body, Keys.Enter)
                    Assert.Equal({"Lonely", "Yesterday"}, Titles(body.dgvPlayList))
 
                    Assert.True(Pump(Function() Video.wmpKaraoke.URL.EndsWith("yesterday.wav") And Video.wmpKaraoke.playState = WMPPlayState.wmppsPlaying, 10000))
@@ -314,7 +286,7 @@ Public Class SongTests
     Public Sub RunningTextFromMstRuntextScrollsOnTheIdlePanel()
         Ui.Run(Sub()
                    Sql(Db2, "INSERT INTO mst_runtext (runtext_desc) VALUES ('Happy hour until 7'), ('Order at the bar')")
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.Equal(2, Loader.dgvRunText.RowCount)
                    Assert.True(Pump(Function() body.lblRunText.Text = "Happy hour until 7"))
                    Assert.True(Pump(Function() body.lblRunText.Left < body.pnlRunText.Width - 50))
@@ -328,9 +300,9 @@ Public Class SongTests
     <Fact>
     Public Sub IdleSwitchShowsTheIdlePanelAndClosesAnOpenPicker()
         Ui.Run(Sub()
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Dim backdrop As BackgroundPlayer = Global.MainPLayer.My.MyProject.Forms.BackgroundPlayer
-                   Press(body, Keys.Control Or Keys.J)
+                   Key(body, Keys.Control Or Keys.J)
                    Dim picker As FCategori = Global.MainPLayer.My.MyProject.Forms.FCategori
                    Assert.True(picker.Visible)
 
@@ -355,21 +327,21 @@ Public Class SongTests
                    For i As Integer = 1 To 12
                        AddSong("Song " & i.ToString("00"), "Singer", "\pop\s" & i & ".wav")
                    Next
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 12))
                    For i As Integer = 1 To 11
-                       Press(body, Keys.Down)
+                       Key(body, Keys.Down)
                    Next
 
-                   Press(body, Keys.Alt Or Keys.P)
+                   Key(body, Keys.Alt Or Keys.P)
                    Assert.Equal(2, body.dgvSongList.CurrentCell.RowIndex)
-                   Press(body, Keys.Alt Or Keys.P)
+                   Key(body, Keys.Alt Or Keys.P)
                    Assert.Equal(0, body.dgvSongList.CurrentCell.RowIndex)
 
                    Loader.lbl_remote.Text = "2"
-                   Press(body, Keys.Down)
-                   Press(body, Keys.Down)
-                   Press(body, Keys.Alt Or Keys.Q)
+                   Key(body, Keys.Down)
+                   Key(body, Keys.Down)
+                   Key(body, Keys.Alt Or Keys.Q)
                    Assert.Equal(0, body.dgvSongList.CurrentCell.RowIndex)
                End Sub)
     End Sub
@@ -377,19 +349,19 @@ Public Class SongTests
     <Fact>
     Public Sub TempoKeysShowTheNewStepAndKeepTheLimits()
         Ui.Run(Sub()
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Dim shown As Func(Of String) = Function() Global.MainPLayer.My.MyProject.Forms.FTempo.txt_tempo.Text
-                   Press(body, Keys.Alt Or Keys.E)
+                   Key(body, Keys.Alt Or Keys.E)
                    Assert.Equal("1", shown())
                    Assert.Equal("1.2", Loader.txttempo.Text)
                    For i As Integer = 1 To 5
-                       Press(body, Keys.Alt Or Keys.E)
+                       Key(body, Keys.Alt Or Keys.E)
                    Next
                    Assert.Equal("5", shown())
                    Assert.Equal("2", Loader.txttempo.Text)
 
                    For i As Integer = 1 To 11
-                       Press(body, Keys.Alt Or Keys.F)
+                       Key(body, Keys.Alt Or Keys.F)
                    Next
                    Assert.Equal("-5", shown())
                    Assert.Equal("0.75", Loader.txttempo.Text)
@@ -400,10 +372,10 @@ Public Class SongTests
     Public Sub ASongPlayedAfterAKeyChangeStartsAtTheNormalKey()
         Ui.Run(Sub()
                    AddSong("Love Song", "Adele", "\pop\love.wav", 30)
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 1))
-                   Press(body, Keys.Alt Or Keys.C)
-                   Press(body, Keys.Alt Or Keys.C)
+                   Key(body, Keys.Alt Or Keys.C)
+                   Key(body, Keys.Alt Or Keys.C)
                    Assert.Equal(1.2F, Video.acc.API.Pitch, 3)
 
                    PlayNow(body)
@@ -416,7 +388,7 @@ Public Class SongTests
     Public Sub ScoreShowsInTheLastSecondsOfASong()
         Ui.Run(Sub()
                    AddSong("Love Song", "Adele", "\pop\love.wav", 6)
-                   Dim body As PlayerBody = ScreenOne()
+                   Dim body As PlayerBody = Screen1()
                    Assert.True(Pump(Function() body.dgvSongList.RowCount = 1))
                    Pump(3500)
                    PlayNow(body)

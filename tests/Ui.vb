@@ -142,6 +142,59 @@ Public Module Ui
     End Function
 
     ''' <summary>
+    ''' Screen 1 up behind the licence check for room 1, the way the "active" screen-1 branch of
+    ''' FLoading's tm_db_Tick brings it (FLoading.4.vb). The room poll is stopped: the test moves it.
+    ''' </summary>
+    Public Function Screen1() As PlayerBody
+        Dim f As FLoading = BehindCheck()
+        f.tm_db.Stop()
+        f.txtIdroom.Text = "1"
+        f.txtRoomCondisi.Text = "active"
+        Dim body As PlayerBody = Global.MainPLayer.My.MyProject.Forms.PlayerBody
+        body.Show()
+        body.Visible = True
+        f.Hide()
+        body.Activate()
+        body.TimerMainForm.Start()
+        Global.MainPLayer.My.MyProject.Forms.PlayerSingle.NextSongTimer.Start()
+        Global.MainPLayer.My.MyProject.Forms.PlayerSingle.TimerDuration.Start()
+        Global.MainPLayer.My.MyProject.Forms.PlayerSingle.TimerNilai.Start()
+        body.Activate()
+        Return body
+    End Function
+
+    ''' <summary>
+    ''' Screen 2 up the same way: PlayerDouble with its forms.
+    ''' </summary>
+    Public Function Screen2() As PlayerDouble
+        Setting("screentype", "2")
+        Dim f As FLoading = BehindCheck()
+        f.tm_db.Stop()
+        f.txtIdroom.Text = "1"
+        f.txtRoomCondisi.Text = "active"
+        Dim player As PlayerDouble = Global.MainPLayer.My.MyProject.Forms.PlayerDouble
+        player.Show()
+        player.Visible = True
+        f.Hide()
+        player.Activate()
+        Return player
+    End Function
+
+    ''' <summary>
+    ''' A key pressed on the form, through its own KeyDown handler.
+    ''' </summary>
+    Public Sub Key(ByVal f As Form, ByVal keys As Keys)
+        CallPrivate(f, f.GetType().Name & "_KeyDown", f, New KeyEventArgs(keys))
+    End Sub
+
+    ''' <summary>
+    ''' The open form of that type, if any.
+    ''' </summary>
+    Public Function Open(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
+    End Function
+
+    ''' <summary>
     ''' Closes every form of the earlier test, drops the default instances and settings, and
     ''' empties the tables that tests fill.
     ''' </summary>
@@ -157,10 +210,10 @@ Public Module Ui
             End If
         Next
         Global.MainPLayer.My.MySettings.Default.Reload()
-        For Each table As String In {"t_room", "t_playlist", "t_lagu", "t_movie", "t_category", "t_pmember"}
+        For Each table As String In {"t_room", "t_playlist", "t_lagu", "t_movie", "t_category", "t_pmember", "t_royalti"}
             Sql(Db1, "DELETE FROM " & table)
         Next
-        For Each table As String In {"mst_trxroom", "mst_runtext", "mst_member", "t_call_waiter"}
+        For Each table As String In {"mst_trxroom", "mst_runtext", "mst_member", "t_call_waiter", "t_saran"}
             Sql(Db2, "DELETE FROM " & table)
         Next
     End Sub
