@@ -24,7 +24,7 @@ Partial Public Class FLoading
     ''' MainPlayer is brought back, climbs while a player is brought up, and stays at 10 once the
     ''' player is running.
     ''' </summary>
-    Private Sub tm_db_Tick(sender As Object, e As EventArgs)
+    Private Sub tm_db_Tick(sender As Object, e As EventArgs) Handles tm_db.Tick
         room()
         ' Any exception ends the tick silently, for example an empty dg_room or non-numeric text
         ' in a comparison. Steps that already ran stay done, and the next tick starts from
@@ -216,6 +216,8 @@ Partial Public Class FLoading
 
                             PlayerSingle.Close()
                             PlayerSingle.Dispose()
+                            BackgroundPlayer.Close()
+                            BackgroundPlayer.Dispose()
 
                             MainPlayer.Show()
                             MainPlayer.Visible = True

@@ -163,6 +163,9 @@ Partial Public Class FLoading
         Call jam()
         Call waktu_abis()
     End Sub
+    Private Sub tm_home_Tick(sender As Object, e As EventArgs) Handles tm_home.Tick
+        Call ctrl_home()
+    End Sub
     Private Sub tm_check_Tick(sender As Object, e As EventArgs) Handles tm_check.Tick
         ' Stopping first makes this check run only once.
         tm_check.Stop()

@@ -29,10 +29,32 @@ Partial Public Class FLoading
         SerialPort1.Close()
     End Sub
 
+    ''' <summary>
+    ''' Fills dg_room with this room's row of t_room, its columns in the table's order.
+    ''' </summary>
     Private Sub room()
+        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
+        connection.Open()
+        Dim dt_room As New DataTable
+        Dim da_room As New MySqlDataAdapter("SELECT * FROM t_room WHERE room_name = @room", connection)
+        da_room.SelectCommand.Parameters.AddWithValue("@room", txtRoom.Text)
+        da_room.Fill(dt_room)
+        dg_room.DataSource = dt_room
+        dg_room.Refresh()
+        connection.Close()
+        connection.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Runs a statement on db1.
+    ''' </summary>
     Private Sub ExecuteNonQuery(ByVal sql As String)
+        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
+        connection.Open()
+        Dim command As New MySqlCommand(sql, connection)
+        command.ExecuteNonQuery()
+        connection.Close()
+        connection.Dispose()
     End Sub
 
     Friend Sub refresh_playlist()
@@ -47,10 +69,31 @@ Partial Public Class FLoading
     Friend Sub prior_playlist()
     End Sub
 
+    ''' <summary>
+    ''' Empties this room's queue.
+    ''' </summary>
     Private Sub clear_playlist()
+        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
+        connection.Open()
+        Dim command As New MySqlCommand("DELETE FROM t_playlist WHERE room_id = @room", connection)
+        command.Parameters.AddWithValue("@room", txtIdroom.Text)
+        command.ExecuteNonQuery()
+        connection.Close()
+        connection.Dispose()
+        refresh_playlist()
     End Sub
 
+    ''' <summary>
+    ''' Clears the song pushed to this room (t_room's column 14), so it plays once.
+    ''' </summary>
     Private Sub update_kirim_lagu()
+        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
+        connection.Open()
+        Dim command As New MySqlCommand("UPDATE t_room SET kirim_lagu = '' WHERE room_id = @room", connection)
+        command.Parameters.AddWithValue("@room", txtIdroom.Text)
+        command.ExecuteNonQuery()
+        connection.Close()
+        connection.Dispose()
     End Sub
 
     Friend Sub update_popular()
@@ -99,8 +142,10 @@ Partial Public Class FLoading
     End Sub
 
     Private Sub restart()
+        Shell("shutdown /r /t 0", AppWinStyle.Hide)
     End Sub
 
     Private Sub shutdown()
+        Shell("shutdown /s /t 0", AppWinStyle.Hide)
     End Sub
 End Class
