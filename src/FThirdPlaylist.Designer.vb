@@ -29,20 +29,33 @@ Partial Class FThirdPlaylist
         '
         'dgvPlayList
         '
+        Me.dgvPlayList.AllowUserToAddRows = False
+        Me.dgvPlayList.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(55, Byte), Integer), CType(CType(45, Byte), Integer))
+        Me.dgvPlayList.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.dgvPlayList.ColumnHeadersVisible = False
+        Me.dgvPlayList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dgvPlayList.Location = New System.Drawing.Point(0, 0)
         Me.dgvPlayList.Name = "dgvPlayList"
+        Me.dgvPlayList.ReadOnly = True
+        Me.dgvPlayList.RowHeadersVisible = False
+        Me.dgvPlayList.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(55, Byte), Integer), CType(CType(45, Byte), Integer))
+        Me.dgvPlayList.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dgvPlayList.RowTemplate.DefaultCellStyle.ForeColor = System.Drawing.Color.White
+        Me.dgvPlayList.Size = New System.Drawing.Size(1200, 480)
         Me.dgvPlayList.TabIndex = 0
         '
         'FThirdPlaylist
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(300, 150)
+        Me.ClientSize = New System.Drawing.Size(1200, 480)
         Me.Controls.Add(Me.dgvPlayList)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Location = New System.Drawing.Point(2600, 192)
         Me.Name = "FThirdPlaylist"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         CType(Me.dgvPlayList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -23,19 +23,33 @@ Partial Class MainPlayer
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.FlashMainPlayer = New AxShockwaveFlashObjects.AxShockwaveFlash()
+        CType(Me.FlashMainPlayer, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
+        '
+        'FlashMainPlayer
+        '
+        Me.FlashMainPlayer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FlashMainPlayer.Enabled = True
+        Me.FlashMainPlayer.Location = New System.Drawing.Point(0, 0)
+        Me.FlashMainPlayer.Name = "FlashMainPlayer"
+        Me.FlashMainPlayer.Size = New System.Drawing.Size(1280, 720)
+        Me.FlashMainPlayer.TabIndex = 0
         '
         'MainPlayer
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(300, 150)
+        Me.ClientSize = New System.Drawing.Size(1280, 720)
+        Me.Controls.Add(Me.FlashMainPlayer)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "MainPlayer"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        CType(Me.FlashMainPlayer, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents FlashMainPlayer As AxShockwaveFlashObjects.AxShockwaveFlash
 End Class
