@@ -8,7 +8,7 @@ Partial Public Class FLoading
     Private Svol As Integer
     Private brand As String
     Private home As String
-    Private hw As clsComputerInfo
+    Private hw As New clsComputerInfo
     Private sn1 As String
     Private sn2 As String
     Private sn3 As String
