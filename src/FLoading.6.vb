@@ -141,15 +141,52 @@ Partial Public Class FLoading
     End Sub
 
     Friend Sub add_member()
+        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
+        connection.Open()
+        Dim command As New MySqlCommand("INSERT INTO t_pmember (id_member, lagu_id) VALUES (@id_member, @lagu_id)", connection)
+        command.Parameters.AddWithValue("@id_member", lbl_member.Text)
+        command.Parameters.AddWithValue("@lagu_id", id_lagu.Text)
+        command.ExecuteNonQuery()
+        connection.Close()
+        connection.Dispose()
     End Sub
 
     Friend Sub del_member()
+        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
+        connection.Open()
+        Dim command As New MySqlCommand("DELETE FROM t_pmember WHERE id_member = @id_member AND lagu_id = (SELECT lagu_id FROM t_playlist WHERE playlist_id = @playlist_id)", connection)
+        command.Parameters.AddWithValue("@id_member", lbl_member.Text)
+        command.Parameters.AddWithValue("@playlist_id", playlist_id.Text)
+        command.ExecuteNonQuery()
+        connection.Close()
+        connection.Dispose()
     End Sub
 
     Friend Sub clear_member()
+        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
+        connection.Open()
+        Dim command As New MySqlCommand("DELETE FROM t_pmember WHERE id_member = @id_member", connection)
+        command.Parameters.AddWithValue("@id_member", lbl_member.Text)
+        command.ExecuteNonQuery()
+        connection.Close()
+        connection.Dispose()
     End Sub
 
     Friend Sub load_member()
+        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
+        connection.Open()
+        Dim dt_member As New DataTable
+        Dim command As New MySqlCommand("SELECT lagu_id FROM t_pmember WHERE id_member = @id_member ORDER BY pmember_id", connection)
+        command.Parameters.AddWithValue("@id_member", lbl_member.Text)
+        Dim da_member As New MySqlDataAdapter(command)
+        da_member.Fill(dt_member)
+        connection.Close()
+        connection.Dispose()
+        ' Each saved song joins the end of the queue the way a chosen song does.
+        For Each row As DataRow In dt_member.Rows
+            id_lagu.Text = row(0)
+            add_playlist()
+        Next
     End Sub
 
     Friend Sub preset()
