@@ -33,40 +33,44 @@ Partial Public Class FLoading
     ''' Fills dg_room with this room's row of t_room, its columns in the table's order.
     ''' </summary>
     Private Sub room()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim dt_room As New DataTable
-        Dim da_room As New MySqlDataAdapter("SELECT * FROM t_room WHERE room_name = @room", connection)
-        da_room.SelectCommand.Parameters.AddWithValue("@room", txtRoom.Text)
-        da_room.Fill(dt_room)
-        dg_room.DataSource = dt_room
+        dg_room.DataSource = ExecuteTable("SELECT * FROM t_room WHERE room_name = @room", "@room", txtRoom.Text)
         dg_room.Refresh()
-        connection.Close()
-        connection.Dispose()
     End Sub
 
     ''' <summary>
-    ''' Runs a statement on db1.
+    ''' Runs a statement on db1; its parameters come as name and value pairs.
     ''' </summary>
-    Private Sub ExecuteNonQuery(ByVal sql As String)
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand(sql, connection)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+    Private Sub ExecuteNonQuery(ByVal sql As String, ParamArray parameters() As Object)
+        Using command As MySqlCommand = Db1Command(sql, parameters)
+            command.Connection.Open()
+            command.ExecuteNonQuery()
+            command.Connection.Dispose()
+        End Using
     End Sub
 
+    ''' <summary>
+    ''' The rows that a query on db1 answers; its parameters come as name and value pairs.
+    ''' </summary>
+    Private Function ExecuteTable(ByVal sql As String, ParamArray parameters() As Object) As DataTable
+        Dim table As New DataTable
+        Using command As MySqlCommand = Db1Command(sql, parameters)
+            Dim adapter As New MySqlDataAdapter(command)
+            adapter.Fill(table)
+            command.Connection.Dispose()
+        End Using
+        Return table
+    End Function
+
+    Private Function Db1Command(ByVal sql As String, ByVal parameters() As Object) As MySqlCommand
+        Dim command As New MySqlCommand(sql, New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text))
+        For i As Integer = 0 To parameters.Length - 1 Step 2
+            command.Parameters.AddWithValue(parameters(i), parameters(i + 1))
+        Next
+        Return command
+    End Function
+
     Friend Sub refresh_playlist()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim dt_playlist As New DataTable
-        Dim command As New MySqlCommand("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id, playlist_id FROM t_playlist WHERE room_id = @room_id ORDER BY seq_id", connection)
-        command.Parameters.AddWithValue("@room_id", txtIdroom.Text)
-        Dim da_playlist As New MySqlDataAdapter(command)
-        da_playlist.Fill(dt_playlist)
-        connection.Close()
-        connection.Dispose()
+        Dim dt_playlist As DataTable = ExecuteTable("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id, playlist_id FROM t_playlist WHERE room_id = @room_id ORDER BY seq_id", "@room_id", txtIdroom.Text)
         ' The callers read the cells by index (1 title ... 9 playlist_id) and row 0 right after
         ' this call, so the grids are bound here, not on another thread.
         If txtScreen.Text = 1 Then
@@ -83,39 +87,19 @@ Partial Public Class FLoading
     End Sub
 
     Friend Sub add_playlist()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
         ' The song goes to the end of this room's queue.
-        Dim command As New MySqlCommand("INSERT INTO t_playlist (singer1, title1, path, vol, vocal, category, hits, popular, lagu_id, room_id, seq_id) SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id, @room_id, (SELECT seq FROM (SELECT IFNULL(MAX(seq_id), 0) + 1 AS seq FROM t_playlist WHERE room_id = @room_id) AS tail) FROM t_lagu WHERE lagu_id = @lagu_id", connection)
-        command.Parameters.AddWithValue("@room_id", txtIdroom.Text)
-        command.Parameters.AddWithValue("@lagu_id", id_lagu.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("INSERT INTO t_playlist (singer1, title1, path, vol, vocal, category, hits, popular, lagu_id, room_id, seq_id) SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id, @room_id, (SELECT seq FROM (SELECT IFNULL(MAX(seq_id), 0) + 1 AS seq FROM t_playlist WHERE room_id = @room_id) AS tail) FROM t_lagu WHERE lagu_id = @lagu_id", "@room_id", txtIdroom.Text, "@lagu_id", id_lagu.Text)
         refresh_playlist()
     End Sub
 
     Friend Sub del_playlist()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand("DELETE FROM t_playlist WHERE playlist_id = @playlist_id", connection)
-        command.Parameters.AddWithValue("@playlist_id", playlist_id.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("DELETE FROM t_playlist WHERE playlist_id = @playlist_id", "@playlist_id", playlist_id.Text)
         refresh_playlist()
     End Sub
 
     Friend Sub prior_playlist()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
         ' The entry takes a place before the head of this room's queue.
-        Dim command As New MySqlCommand("UPDATE t_playlist SET seq_id = (SELECT seq FROM (SELECT IFNULL(MIN(seq_id), 0) - 1 AS seq FROM t_playlist WHERE room_id = @room_id) AS head) WHERE playlist_id = @playlist_id", connection)
-        command.Parameters.AddWithValue("@room_id", txtIdroom.Text)
-        command.Parameters.AddWithValue("@playlist_id", playlist_id.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("UPDATE t_playlist SET seq_id = (SELECT seq FROM (SELECT IFNULL(MIN(seq_id), 0) - 1 AS seq FROM t_playlist WHERE room_id = @room_id) AS head) WHERE playlist_id = @playlist_id", "@room_id", txtIdroom.Text, "@playlist_id", playlist_id.Text)
         refresh_playlist()
     End Sub
 
@@ -123,13 +107,7 @@ Partial Public Class FLoading
     ''' Empties this room's queue.
     ''' </summary>
     Private Sub clear_playlist()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand("DELETE FROM t_playlist WHERE room_id = @room", connection)
-        command.Parameters.AddWithValue("@room", txtIdroom.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("DELETE FROM t_playlist WHERE room_id = @room", "@room", txtIdroom.Text)
         refresh_playlist()
     End Sub
 
@@ -137,36 +115,15 @@ Partial Public Class FLoading
     ''' Clears the song pushed to this room (t_room's column 14), so it plays once.
     ''' </summary>
     Private Sub update_kirim_lagu()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand("UPDATE t_room SET kirim_lagu = '' WHERE room_id = @room", connection)
-        command.Parameters.AddWithValue("@room", txtIdroom.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("UPDATE t_room SET kirim_lagu = '' WHERE room_id = @room", "@room", txtIdroom.Text)
     End Sub
 
     Friend Sub update_popular()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand("UPDATE t_lagu SET popular = @popular WHERE lagu_id = @lagu_id", connection)
-        command.Parameters.AddWithValue("@popular", txtpopular.Text)
-        command.Parameters.AddWithValue("@lagu_id", lbl_idlaguroyalti.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("UPDATE t_lagu SET popular = @popular WHERE lagu_id = @lagu_id", "@popular", txtpopular.Text, "@lagu_id", lbl_idlaguroyalti.Text)
     End Sub
 
     Friend Sub insert_royalti()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand("INSERT INTO t_royalti (lagu_id, room_id, path) VALUES (@lagu_id, @room_id, @path)", connection)
-        command.Parameters.AddWithValue("@lagu_id", lbl_idlaguroyalti.Text)
-        command.Parameters.AddWithValue("@room_id", txtIdroom.Text)
-        command.Parameters.AddWithValue("@path", txtPathvalue.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("INSERT INTO t_royalti (lagu_id, room_id, path) VALUES (@lagu_id, @room_id, @path)", "@lagu_id", lbl_idlaguroyalti.Text, "@room_id", txtIdroom.Text, "@path", txtPathvalue.Text)
     End Sub
 
     ''' <summary>
@@ -184,49 +141,20 @@ Partial Public Class FLoading
     End Sub
 
     Friend Sub add_member()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand("INSERT INTO t_pmember (id_member, lagu_id) VALUES (@id_member, @lagu_id)", connection)
-        command.Parameters.AddWithValue("@id_member", lbl_member.Text)
-        command.Parameters.AddWithValue("@lagu_id", id_lagu.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("INSERT INTO t_pmember (id_member, lagu_id) VALUES (@id_member, @lagu_id)", "@id_member", lbl_member.Text, "@lagu_id", id_lagu.Text)
     End Sub
 
     Friend Sub del_member()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand("DELETE FROM t_pmember WHERE id_member = @id_member AND lagu_id = (SELECT lagu_id FROM t_playlist WHERE playlist_id = @playlist_id)", connection)
-        command.Parameters.AddWithValue("@id_member", lbl_member.Text)
-        command.Parameters.AddWithValue("@playlist_id", playlist_id.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("DELETE FROM t_pmember WHERE id_member = @id_member AND lagu_id = (SELECT lagu_id FROM t_playlist WHERE playlist_id = @playlist_id)", "@id_member", lbl_member.Text, "@playlist_id", playlist_id.Text)
     End Sub
 
     Friend Sub clear_member()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim command As New MySqlCommand("DELETE FROM t_pmember WHERE id_member = @id_member", connection)
-        command.Parameters.AddWithValue("@id_member", lbl_member.Text)
-        command.ExecuteNonQuery()
-        connection.Close()
-        connection.Dispose()
+        ExecuteNonQuery("DELETE FROM t_pmember WHERE id_member = @id_member", "@id_member", lbl_member.Text)
     End Sub
 
     Friend Sub load_member()
-        Dim connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text & "")
-        connection.Open()
-        Dim dt_member As New DataTable
-        Dim command As New MySqlCommand("SELECT lagu_id FROM t_pmember WHERE id_member = @id_member ORDER BY pmember_id", connection)
-        command.Parameters.AddWithValue("@id_member", lbl_member.Text)
-        Dim da_member As New MySqlDataAdapter(command)
-        da_member.Fill(dt_member)
-        connection.Close()
-        connection.Dispose()
         ' Each saved song joins the end of the queue the way a chosen song does.
-        For Each row As DataRow In dt_member.Rows
+        For Each row As DataRow In ExecuteTable("SELECT lagu_id FROM t_pmember WHERE id_member = @id_member ORDER BY pmember_id", "@id_member", lbl_member.Text).Rows
             id_lagu.Text = row(0)
             add_playlist()
         Next
