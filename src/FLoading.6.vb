@@ -193,13 +193,7 @@ Partial Public Class FLoading
             End If
         End If
         If password <> txtQRpass.Text Then
-            Using connection As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db1.Text)
-                Dim command As New MySqlCommand("UPDATE t_room SET qr_pass = @pass WHERE room_id = @room", connection)
-                command.Parameters.AddWithValue("@pass", password)
-                command.Parameters.AddWithValue("@room", txtIdroom.Text)
-                connection.Open()
-                command.ExecuteNonQuery()
-            End Using
+            ExecuteNonQuery("UPDATE t_room SET qr_pass = @pass WHERE room_id = @room", "@pass", password, "@room", txtIdroom.Text)
             txtQRpass.Text = password
         End If
     End Sub
