@@ -509,7 +509,7 @@ Partial Public Class PlayerDouble
                     End If
                     lbl_count.Text = dgvMovieList.RowCount
                     tryslidermovielist()
-                    dgvMovieList.Rows(1).Selected = True
+                    dgvMovieList.Rows(0).Selected = True
 
                 Else
 
@@ -564,7 +564,7 @@ Partial Public Class PlayerDouble
 
                     lbl_count.Text = dgvSongList.RowCount
                     tryslidersonglist()
-                    dgvSongList.Rows(1).Selected = True
+                    dgvSongList.Rows(0).Selected = True
 
                 End If
 
@@ -617,10 +617,12 @@ Partial Public Class PlayerDouble
                     lbl_count.Text = dgvMovieList.RowCount
                     tryslidermovielist()
                     ' A short new page moves the highlight to row 0 and tells the Flash overlay
-                    ' about slot 1.
+                    ' about slot 1; a full one selects row 8, under slot 9.
                     If lbl_count.Text < 9 Then
                         dgvMovieList.Rows(0).Selected = True
                         AxShockwaveFlash1.SetVariable("txt1_text.text", 1)
+                    Else
+                        dgvMovieList.Rows(8).Selected = True
                     End If
 
                 Else
@@ -680,6 +682,8 @@ Partial Public Class PlayerDouble
                     If lbl_count.Text < 9 Then
                         dgvSongList.Rows(0).Selected = True
                         AxShockwaveFlash1.SetVariable("txt1_text.text", 1)
+                    Else
+                        dgvSongList.Rows(8).Selected = True
                     End If
 
                 End If

@@ -72,6 +72,15 @@ Partial Public Class PlayerDouble
     End Sub
 
     ''' <summary>
+    ''' The lists select a row with Rows(n).Selected and read it back through SelectedCells. With
+    ''' MultiSelect off that row replaces the one selected before, but Mono keeps both, so the row
+    ''' selected last (SelectedRows(0)) is made the only one.
+    ''' </summary>
+    Private Sub dgvSongList_SelectionChanged(sender As Object, e As System.EventArgs) Handles dgvSongList.SelectionChanged, dgvMovieList.SelectionChanged
+        If sender.SelectedRows.Count > 1 Then sender.CurrentCell = sender.SelectedRows(0).Cells(0)
+    End Sub
+
+    ''' <summary>
     ''' This picks the fill method that matches the exact row count, so no row index past the end is
     ''' ever read. With ten or more rows no branch runs, and the slider keeps whatever it showed
     ''' before.

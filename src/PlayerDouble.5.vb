@@ -40,11 +40,9 @@ Partial Public Class PlayerDouble
         If e.command = "karaoke" Then karaoke()
         If e.command = "playlist" Then playlist()
         If e.command = "new" Then newlist()
-        If e.command = "hits" Then
-        End If
+        If e.command = "hits" Then hits()
         If e.command = "popular" Then popular()
-        If e.command = "movie" Then
-        End If
+        If e.command = "movie" Then movie()
 
         If e.command = "mic+" Then mic_up()
         If e.command = "mic-" Then mic_down()
@@ -86,8 +84,7 @@ Partial Public Class PlayerDouble
             End If
         End If
 
-        If e.command = "preview" Then
-        End If
+        If e.command = "preview" Then preview()
 
 
 
