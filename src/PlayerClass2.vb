@@ -47,7 +47,7 @@ Public Class PlayerClass2
                     ' carry over.
                     formVideoPlayer.trbPitchDisplay2.Value = 0
                     FLoading.txtkey.Text = "1"
-                    formVideoPlayer.txtPitchDisplay2.Text = "1.0"
+                    formVideoPlayer.acc.API.Pitch = 1
                     FLoading.txttempo.Text = "1"
                     formVideoPlayer.acc.API.Tempo = 1
 
@@ -87,7 +87,7 @@ Public Class PlayerClass2
                     ' either.
                     formVideoPlayer.trbPitchDisplay2.Value = 0
                     FLoading.txtkey.Text = "1"
-                    formVideoPlayer.txtPitchDisplay2.Text = "1.0"
+                    formVideoPlayer.acc.API.Pitch = 1
                     FLoading.txttempo.Text = "1"
                     formVideoPlayer.acc.API.Tempo = 1
 

@@ -381,6 +381,7 @@ Partial Public Class PlayerDouble
                     CheckPause = False
 
                     ' The next-song values were read from row 0 before this deletion.
+                    FLoading.playlist_id.Text = idsong
                     FLoading.del_playlist()
 
                 Else

@@ -39,7 +39,7 @@ Partial Public Class PlayerDouble
                 ' only writes the step label: 0.75 to 0.95 become -5 to -1, 1 becomes 0, 1.2 to
                 ' 1.8 become 1 to 4, and 2 or more becomes 5.
                 formVideoPlayer.acc.API.Tempo = FLoading.txttempo.Text
-                If FLoading.txttempo.Text = 0.75 Then
+                If FLoading.txttempo.Text <= 0.75 Then
                     FLoading.txttempo.Text = 0.75
                     FTempo.txt_tempo.Text = "-5"
                 ElseIf FLoading.txttempo.Text = 0.8 Then
