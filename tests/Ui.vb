@@ -164,10 +164,10 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' Screen 2 up the same way: PlayerDouble with its forms.
+    ''' Screen 2 (or 3) up the same way: PlayerDouble with its forms.
     ''' </summary>
-    Public Function Screen2() As PlayerDouble
-        Setting("screentype", "2")
+    Public Function Screen2(Optional ByVal screens As String = "2") As PlayerDouble
+        Setting("screentype", screens)
         Dim f As FLoading = BehindCheck()
         f.tm_db.Stop()
         f.txtIdroom.Text = "1"
