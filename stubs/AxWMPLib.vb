@@ -153,8 +153,13 @@ Namespace AxWMPLib
             If _target = WMPPlayState.wmppsPlaying Then Enqueue(WMPPlayState.wmppsPaused)
         End Sub
 
+        ' Stop takes effect at once, as on the real control: the events still waiting are dropped.
         Friend Sub DoStop()
-            If _media IsNot Nothing AndAlso _target <> WMPPlayState.wmppsStopped Then Enqueue(WMPPlayState.wmppsStopped)
+            If _media IsNot Nothing AndAlso _target <> WMPPlayState.wmppsStopped Then
+                _pending.Clear()
+                _target = WMPPlayState.wmppsStopped
+                EnterState(WMPPlayState.wmppsStopped)
+            End If
         End Sub
 
         Friend Sub Unload()

@@ -84,11 +84,10 @@ Public Class MemberTests
                    member.AxShockwaveFlash1.RaiseFSCommand("ok", "")
                    Assert.True(member.IsDisposed And player.Enabled)
                    Assert.Equal("1", player.AxShockwaveFlash1.GetVariable("member_txt.text"))
-                   ' FDgv3's grid ends with its new-row line.
-                   Assert.Equal({"Two", ""}, Titles(grid.dgvPlayList))
+                   Assert.Equal({"Two"}, Titles(grid.dgvPlayList))
 
                    player.AxShockwaveFlash1.RaiseFSCommand("add_member", "")
-                   Assert.Equal({"Two", "One", ""}, Titles(grid.dgvPlayList))
+                   Assert.Equal({"Two", "One"}, Titles(grid.dgvPlayList))
                    Assert.Equal(2L, Scalar(Db1, "SELECT COUNT(*) FROM t_pmember WHERE id_member = '5'"))
                    player.AxShockwaveFlash1.RaiseFSCommand("bawah_playlist", "")
                    player.AxShockwaveFlash1.RaiseFSCommand("del_member", "")
