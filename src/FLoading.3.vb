@@ -12,6 +12,7 @@ Partial Public Class FLoading
     Private screentype As String
     Private deviceHandle As Integer
     Private Declare Function usb_relay_device_close_one_relay_channel Lib "usb_relay_device.dll" (ByVal handle_Renamed As Integer, ByVal channel As Integer) As Integer
+    Private Declare Function usb_relay_device_open_one_relay_channel Lib "usb_relay_device.dll" (ByVal handle_Renamed As Integer, ByVal channel As Integer) As Integer
     Private Declare Function usb_relay_device_enumerate Lib "usb_relay_device.dll" () As Integer
     Private Declare Function usb_relay_device_open Lib "usb_relay_device.dll" (ByVal usbrdi As Integer) As Integer
     Private Declare Function usb_relay_init Lib "usb_relay_device.dll" () As Integer
@@ -138,6 +139,15 @@ Partial Public Class FLoading
         ' Any nonzero return from the relay library counts as a failure and is reported.
         If ret <> 0 Then
             MsgBox("usb_relay_device_close_one_relay_channel fail " & ret)
+            Exit Sub
+        End If
+    End Sub
+    Private Sub openOne(ByRef channel As Integer)
+        Dim ret As Integer
+
+        ret = usb_relay_device_open_one_relay_channel(deviceHandle, channel)
+        If ret <> 0 Then
+            MsgBox("usb_relay_device_open_one_relay_channel fail " & ret)
             Exit Sub
         End If
     End Sub

@@ -86,13 +86,25 @@ Partial Public Class FLoading
     Friend Sub mic_down()
     End Sub
 
+    ''' <summary>
+    ''' Switches the blackbox (relay channel 1) as txtBlackbox says: "1" on, "0" off.
+    ''' </summary>
     Friend Sub blackbox()
+        If txtBlackbox.Text = "1" Then
+            blackbox_nyala()
+        Else
+            blackbox_mate()
+        End If
     End Sub
 
     Friend Sub blackbox_nyala()
+        If deviceHandle = 0 Then con_blackbox()
+        openOne(1)
     End Sub
 
     Friend Sub blackbox_mate()
+        If deviceHandle = 0 Then con_blackbox()
+        closeOne(1)
     End Sub
 
     Friend Sub qcard()
