@@ -152,13 +152,27 @@ Partial Public Class FLoading
     Friend Sub load_member()
     End Sub
 
+    ''' <summary>
+    ''' Sends the effect preset in txtPreset to the audio processor on SerialPort1 as one line,
+    ''' "PRESET 2" for preset 2. The port is open only when txtCom is not "COM0", and the remote's
+    ''' Alt+K calls this without looking at txtCom.
+    ''' </summary>
     Friend Sub preset()
+        If SerialPort1.IsOpen Then SerialPort1.WriteLine("PRESET " & txtPreset.Text)
     End Sub
 
+    ''' <summary>
+    ''' Sends "MIC UP" (one step louder) to the audio processor on SerialPort1.
+    ''' </summary>
     Friend Sub mic_up()
+        SerialPort1.WriteLine("MIC UP")
     End Sub
 
+    ''' <summary>
+    ''' Sends "MIC DOWN" (one step softer) to the audio processor on SerialPort1.
+    ''' </summary>
     Friend Sub mic_down()
+        SerialPort1.WriteLine("MIC DOWN")
     End Sub
 
     ''' <summary>
