@@ -16,9 +16,6 @@ Partial Public Class PlayerBody
             ' example, "1.2" becomes "1.1".
             str = Val(str - 0.1)
 
-            ' The pitch is applied before the range check below, which adjusts only the text
-            ' fields.
-            PlayerSingle.acc.API.Pitch = str
             FLoading.txtkey.Text = str
 
             ' A pitch factor of 0.5–1.5 in steps of 0.1 is shown as -5 to +5, and 1 (normal) is
@@ -49,6 +46,8 @@ Partial Public Class PlayerBody
                 FLoading.txtkey.Text = 1.5
                 FKey.txt_key.Text = "5"
             End If
+            ' The kept key reaches the player through txtPitchDisplay, which each new song resets.
+            PlayerSingle.txtPitchDisplay.Text = FLoading.txtkey.Text
 
         Catch ex As Exception
 
@@ -64,7 +63,6 @@ Partial Public Class PlayerBody
             str = FLoading.txtkey.Text
             str = Val(str + 0.1)
 
-            PlayerSingle.acc.API.Pitch = str
             FLoading.txtkey.Text = str
 
             If FLoading.txtkey.Text <= 0.5 Then
@@ -93,6 +91,7 @@ Partial Public Class PlayerBody
                 FLoading.txtkey.Text = 1.5
                 FKey.txt_key.Text = "5"
             End If
+            PlayerSingle.txtPitchDisplay.Text = FLoading.txtkey.Text
 
         Catch ex As Exception
 
@@ -172,6 +171,7 @@ Partial Public Class PlayerBody
             FLoading.txttempo.Text = 2
             FTempo.txt_tempo.Text = "5"
         End If
+        PlayerSingle.acc.API.Tempo = FLoading.txttempo.Text
 
     End Sub
     Private Sub tempo_down()
@@ -225,6 +225,7 @@ Partial Public Class PlayerBody
                 FLoading.txttempo.Text = 2
                 FTempo.txt_tempo.Text = "5"
             End If
+            PlayerSingle.acc.API.Tempo = FLoading.txttempo.Text
         Catch ex As Exception
 
         End Try

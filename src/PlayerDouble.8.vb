@@ -149,8 +149,6 @@ Partial Public Class PlayerDouble
                 ' Double for the subtraction, so "1" becomes 0.9.
                 volume = Val(volume - 0.1)
 
-                ' The pitch is sent to the player before the 0.5 floor below is applied.
-                formVideoPlayer.acc.API.Pitch = volume
                 FLoading.txtkey.Text = volume
 
                 ' The text is compared as a number. Each 0.1 of pitch is one key step: 0.5 shows
@@ -181,6 +179,7 @@ Partial Public Class PlayerDouble
                     FLoading.txtkey.Text = 1.5
                     FKey.txt_key.Text = 5
                 End If
+                formVideoPlayer.txtPitchDisplay2.Text = FLoading.txtkey.Text
 
                 AxShockwaveFlash1.SetVariable("txt_key.text", FKey.txt_key.Text)
                 FKey.Left = screens(0).Bounds.Width + screens(1).WorkingArea.Width / 2 - FKey.Width / 2
@@ -203,10 +202,9 @@ Partial Public Class PlayerDouble
                 volume = FLoading.txtkey.Text
 
                 ' The same text-to-Double conversion happens as in key_down, so "1" becomes 1.1
-                ' here. The pitch is sent before the 1.5 cap is applied.
+                ' here.
                 volume = Val(volume + 0.1)
 
-                formVideoPlayer.acc.API.Pitch = volume
                 FLoading.txtkey.Text = volume
 
 
@@ -235,6 +233,7 @@ Partial Public Class PlayerDouble
                     FLoading.txtkey.Text = 1.5
                     FKey.txt_key.Text = 5
                 End If
+                formVideoPlayer.txtPitchDisplay2.Text = FLoading.txtkey.Text
 
                 AxShockwaveFlash1.SetVariable("txt_key.text", FKey.txt_key.Text)
                 FKey.Left = screens(0).Bounds.Width + screens(1).WorkingArea.Width / 2 - FKey.Width / 2
@@ -291,9 +290,6 @@ Partial Public Class PlayerDouble
 
                 End If
 
-                ' The tempo is sent before the cap at 2 below is applied.
-                formVideoPlayer.acc.API.Tempo = FLoading.txttempo.Text
-
                 ' Slow tempos map to -5 (0.75) through -1 (0.95) and fast ones to 1 (1.2) through
                 ' 4 (1.8). At 2 or above the text is clamped to 2 and shown as 5.
                 If FLoading.txttempo.Text = 0.75 Then
@@ -321,6 +317,7 @@ Partial Public Class PlayerDouble
                     FTempo.txt_tempo.Text = "5"
 
                 End If
+                formVideoPlayer.acc.API.Tempo = FLoading.txttempo.Text
 
                 volume = FLoading.txttempo.Text
 

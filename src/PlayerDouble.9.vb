@@ -64,6 +64,7 @@ Partial Public Class PlayerDouble
                     FLoading.txttempo.Text = 2
                     FTempo.txt_tempo.Text = "5"
                 End If
+                formVideoPlayer.acc.API.Tempo = FLoading.txttempo.Text
                 tempo = FLoading.txttempo.Text
                 AxShockwaveFlash1.SetVariable("txt_tempo.text", FTempo.txt_tempo.Text)
                 With FTempo
