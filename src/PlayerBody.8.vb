@@ -227,9 +227,9 @@ Partial Public Class PlayerBody
 
     Sub score()
         Try
-            ' CheckScoreOn starts False, so the first call turns scoring on.
-            ' PlayerSingle.scorestatus is kept equal to it.
-            If CheckScoreOn = True Then
+            ' Each call turns PlayerSingle.scorestatus, set at load from FLoading.txtScrore, the
+            ' other way.
+            If PlayerSingle.scorestatus = True Then
                 CheckScoreOn = False
                 SplashScore.Show()
                 Me.TopMost = False

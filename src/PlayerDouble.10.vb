@@ -178,9 +178,9 @@ Partial Public Class PlayerDouble
                 SplashScore.Left = screens(0).Bounds.Width + screens(1).WorkingArea.Width / 2 - SplashScore.Width / 2
             End If
 
-            ' CheckScoreOn starts False, so the first call turns scoring on. Flash gets 1 for on
-            ' and 2 for off, and formVideoPlayer.scorestatus follows the same state.
-            If CheckScoreOn = True Then
+            ' Each call turns formVideoPlayer.scorestatus, set at load from FLoading.txtScrore,
+            ' the other way. Flash gets 1 for on and 2 for off.
+            If formVideoPlayer.scorestatus = True Then
                 CheckScoreOn = False
                 SplashScore.Show()
 
