@@ -179,7 +179,7 @@ Partial Public Class PlayerDouble
                     FLoading.txtkey.Text = 1.5
                     FKey.txt_key.Text = 5
                 End If
-                formVideoPlayer.txtPitchDisplay2.Text = FLoading.txtkey.Text
+                formVideoPlayer.acc.API.Pitch = FLoading.txtkey.Text
 
                 AxShockwaveFlash1.SetVariable("txt_key.text", FKey.txt_key.Text)
                 FKey.Left = screens(0).Bounds.Width + screens(1).WorkingArea.Width / 2 - FKey.Width / 2
@@ -233,7 +233,7 @@ Partial Public Class PlayerDouble
                     FLoading.txtkey.Text = 1.5
                     FKey.txt_key.Text = 5
                 End If
-                formVideoPlayer.txtPitchDisplay2.Text = FLoading.txtkey.Text
+                formVideoPlayer.acc.API.Pitch = FLoading.txtkey.Text
 
                 AxShockwaveFlash1.SetVariable("txt_key.text", FKey.txt_key.Text)
                 FKey.Left = screens(0).Bounds.Width + screens(1).WorkingArea.Width / 2 - FKey.Width / 2
