@@ -704,10 +704,10 @@ Partial Public Class PlayerDouble
         FLoading.txtPathLagu2.Text = "\\" + FLoading.txtAddress2.Text + "\lagu" + FLoading.txtPathvalue.Text
         CheckPlay = True
         CheckPause = False
-        ' Each new song starts from neutral key and tempo: pitch 0, display "1.0" and tempo 1.
+        ' Each new song starts from neutral key and tempo: pitch 1 and tempo 1.
         formVideoPlayer.trbPitchDisplay2.Value = 0
         FLoading.txtkey.Text = "1"
-        formVideoPlayer.txtPitchDisplay2.Text = "1.0"
+        formVideoPlayer.acc.API.Pitch = 1
         FLoading.txttempo.Text = "1"
         formVideoPlayer.acc.API.Tempo = 1
         formVideoPlayer.AxWMPvideo.stretchToFit = True

@@ -17,7 +17,7 @@ Public Class RemoteTests
         AddRoom("active")
         Dim f As FLoading = BehindCheck()
         Assert.True(Pump(Function() f.txt_kondisi.Text = "10", 8000))
-        Return Global.MainPLayer.My.MyProject.Forms.PlayerBody
+        Return If(f.txtScreen.Text = "1", Global.MainPLayer.My.MyProject.Forms.PlayerBody, Nothing)
     End Function
 
     ''' <summary>
@@ -106,6 +106,28 @@ Public Class RemoteTests
                    Remote(20)
                    Assert.NotNull(Open(Of FCall)())
                    Assert.Equal(Environment.MachineName, Scalar(Db2, "SELECT room_name FROM t_call_waiter"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OnTwoScreensTheQueuedSongPlaysOnItsVocalTrackAndASentSongAtTheNormalKey()
+        Ui.Run(Sub()
+                   Dim one As Integer = AddSong("One", "A", "\pop\one.wav", 30, "R")
+                   Dim two As Integer = AddSong("Two", "B", "\pop\two.wav", 30)
+                   Setting("screentype", "2")
+                   ActiveRoom()
+                   Dim video As formVideoPlayer = Global.MainPLayer.My.MyProject.Forms.formVideoPlayer
+
+                   Sql(Db1, "INSERT INTO t_playlist (singer1, title1, path, vocal, lagu_id, room_id) VALUES ('A', 'One', @p0, 'R', @p1, 1)", "\pop\one.wav", one)
+                   Remote(4)
+                   Assert.True(Pump(Function() video.AxWMPvideo.URL.EndsWith("one.wav") And video.AxWMPvideo.playState = WMPPlayState.wmppsPlaying))
+                   Assert.Equal(3, video.AxWMPvideo.Ctlcontrols.currentAudioLanguageIndex)
+
+                   Remote(16)
+                   Assert.Equal(1.1F, video.acc.API.Pitch)
+                   Remote(5, two)
+                   Assert.True(Pump(Function() video.AxWMPvideo.URL.EndsWith("two.wav")))
+                   Assert.Equal(1.0F, video.acc.API.Pitch)
                End Sub)
     End Sub
 
