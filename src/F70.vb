@@ -1,10 +1,17 @@
 Public Class F70
     ''' <summary>
-    ''' The end-of-song score screen for 70 to 79, showing the score the player has just drawn. The
-    ''' caller places it after Show and closes it.
+    ''' The end-of-song score screen for 70 to 79 (F80 and F90 are the higher bands), showing the
+    ''' score the player has just drawn over the band's picture. The caller places it after Show and
+    ''' closes it.
     ''' </summary>
+    Protected Overridable ReadOnly Property Band As String
+        Get
+            Return "70"
+        End Get
+    End Property
+
     Private Sub F70_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim gambar As String = Application.StartupPath & "\source\image\70.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+        Dim gambar As String = Application.StartupPath & ("\source\image\" & Band & ".png").Replace("\"c, IO.Path.DirectorySeparatorChar)
         If FLoading.lbl_resolusi.Text = "4:3" Then
             Me.Size = New Size(1024, 768)
         Else

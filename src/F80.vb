@@ -1,21 +1,12 @@
+''' <summary>
+''' The end-of-song score screen for 80 to 89: F70 with its band's picture.
+''' </summary>
 Public Class F80
-    ''' <summary>
-    ''' The end-of-song score screen for 80 to 89, showing the score the player has just drawn. The
-    ''' caller places it after Show and closes it.
-    ''' </summary>
-    Private Sub F80_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim gambar As String = Application.StartupPath & "\source\image\80.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
-        If FLoading.lbl_resolusi.Text = "4:3" Then
-            Me.Size = New Size(1024, 768)
-        Else
-            Me.Size = New Size(1280, 720)
-        End If
-        Me.CenterToScreen()
-        Me.BackgroundImage = Image.FromFile(gambar)
-        If FLoading.txtScreen.Text = 1 Then
-            Label1.Text = PlayerBody.txtRndScore.Text
-        Else
-            Label1.Text = PlayerDouble.txtRndScore2.Text
-        End If
-    End Sub
+    Inherits F70
+
+    Protected Overrides ReadOnly Property Band As String
+        Get
+            Return "80"
+        End Get
+    End Property
 End Class

@@ -1,8 +1,14 @@
 Public Class FCall
     ''' <summary>
-    ''' The "waiter called" notice; it closes itself about two seconds after loading.
+    ''' The "waiter called" notice (FTeknisi is the technician's); it closes itself about two
+    ''' seconds after loading.
     ''' </summary>
-    Dim gambar As String = Application.StartupPath & "\source\image\call.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Protected Overridable ReadOnly Property Picture As String
+        Get
+            Return "call.png"
+        End Get
+    End Property
+
     Private Sub FCall_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If FLoading.txtScreen.Text = 1 Then
             PlayerBody.Activate()
@@ -14,7 +20,7 @@ Public Class FCall
         Me.Dispose()
     End Sub
     Private Sub FCall_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.BackgroundImage = Image.FromFile(gambar)
+        Me.BackgroundImage = Image.FromFile(Application.StartupPath & ("\source\image\" & Picture).Replace("\"c, IO.Path.DirectorySeparatorChar))
         Timer1.Start()
     End Sub
 

@@ -1,33 +1,12 @@
+''' <summary>
+''' The "technician called" notice: FCall with its own picture.
+''' </summary>
 Public Class FTeknisi
-    ''' <summary>
-    ''' The "technician called" notice; it closes itself about two seconds after loading.
-    ''' </summary>
-    Dim gambar As String = Application.StartupPath & "\source\image\teknisi.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
-    Private Sub FTeknisi_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If FLoading.txtScreen.Text = 1 Then
-            PlayerBody.Activate()
-            PlayerBody.txtSearchSong.Focus()
-        Else
-            PlayerDouble.Activate()
-            PlayerDouble.txtSearchSong.Focus()
-        End If
-        Me.Dispose()
-    End Sub
-    Private Sub FTeknisi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.BackgroundImage = Image.FromFile(gambar)
-        Timer1.Start()
-    End Sub
+    Inherits FCall
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Timer1.Stop()
-        If FLoading.txtScreen.Text = "1" Then
-            PlayerBody.TopMost = True
-        Else
-            FDgv3.TopMost = True
-            PlayerDouble.Focus()
-            PlayerDouble.Activate()
-        End If
-        Close()
-        Me.Dispose()
-    End Sub
+    Protected Overrides ReadOnly Property Picture As String
+        Get
+            Return "teknisi.png"
+        End Get
+    End Property
 End Class

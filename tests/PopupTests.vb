@@ -69,10 +69,10 @@ Public Class PopupTests
                    Key(body, Keys.Enter)
                    Dim screen As Form = Nothing
                    Assert.True(Pump(Function()
-                                        screen = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(o) TypeOf o Is F70 Or TypeOf o Is F80 Or TypeOf o Is F90)
+                                        screen = Application.OpenForms.OfType(Of F70)().FirstOrDefault()
                                         Return screen IsNot Nothing
                                     End Function, 8000))
-                   Assert.Equal("F" & body.txtRndScore.Text.Substring(0, 1) & "0", screen.Name)
+                   Assert.Equal("F" & body.txtRndScore.Text.Substring(0, 1) & "0", screen.GetType().Name)
                    Assert.Equal(body.txtRndScore.Text, screen.Controls("Label1").Text)
                    Assert.NotNull(screen.BackgroundImage)
                    Assert.False(body.Visible)

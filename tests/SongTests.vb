@@ -393,7 +393,7 @@ Public Class SongTests
                    Pump(3500)
                    PlayNow(body)
 
-                   Dim scored As Func(Of Boolean) = Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) TypeOf f Is F70 OrElse TypeOf f Is F80 OrElse TypeOf f Is F90)
+                   Dim scored As Func(Of Boolean) = Function() Application.OpenForms.OfType(Of F70)().Any()
                    Assert.True(Pump(scored, 7000))
                    Assert.False(body.Visible)
                    Assert.Equal("1", Loader.lbl_score.Text)

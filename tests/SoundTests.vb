@@ -175,7 +175,7 @@ Public Class SoundTests
     ''' The open end-of-song score screen (F70, F80 or F90), if any.
     ''' </summary>
     Private Shared Function ScoreScreen() As Form
-        Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) TypeOf f Is F70 OrElse TypeOf f Is F80 OrElse TypeOf f Is F90)
+        Return Application.OpenForms.OfType(Of F70)().FirstOrDefault()
     End Function
 
     <Fact>
