@@ -7,9 +7,27 @@ Public Class StartTests
     Public Sub TheStartMapsTheSharesAndEndsInTheLicenceRefusal()
         Dim log As String = Path.GetTempFileName()
         Environment.SetEnvironmentVariable("MAINPLAYER_COMMAND_LOG", log)
-        Dim message As String = Nothing
         WScript.Shell.Registry.Clear()
+        Assert.Equal("PLEASE CONTACT ADMINISTRATOR", Start())
+        Assert.True(SpinWait.SpinUntil(Function() File.ReadAllLines(log).Count(Function(l) l = "net use * /delete /y") = 2, 5000))
+        Assert.Equal({"net time \\localhost /set /yes", "net use \\localhost\lagu"}, File.ReadAllLines(log).Take(2))
+        Assert.Equal(0, WScript.Shell.Registry("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\System\DisableTaskMgr"))
+    End Sub
+
+    <Fact>
+    Public Sub TheShippedSerialRefusesABrandThatComputesNone()
+        Assert.Equal("PLEASE CONTACT ADMINISTRATOR", Start(Sub() Setting("brand", "Unknown")))
+    End Sub
+
+    ''' <summary>
+    ''' The program's start with the shipped settings (changed by the given one), until FLoading
+    ''' closes; answers the message that it showed.
+    ''' </summary>
+    Private Shared Function Start(Optional ByVal settings As Action = Nothing) As String
+        Dim message As String = Nothing
         Ui.Run(Sub()
+                   If settings IsNot Nothing Then settings()
+                   Dim f As Global.MainPLayer.FLoading = Loader
                    Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
                    AddHandler closer.Tick, Sub()
                                                For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -20,14 +38,10 @@ Public Class StartTests
                                                Next
                                            End Sub
                    closer.Start()
-                   Dim f As Global.MainPLayer.FLoading = Loader
                    f.Show()
                    Assert.True(Pump(Function() f.IsDisposed, 10000))
                    closer.Dispose()
                End Sub)
-        Assert.Equal("PLEASE CONTACT ADMINISTRATOR", message)
-        Assert.True(SpinWait.SpinUntil(Function() File.ReadAllLines(log).Count(Function(l) l = "net use * /delete /y") = 2, 5000))
-        Assert.Equal({"net time \\localhost /set /yes", "net use \\localhost\lagu"}, File.ReadAllLines(log).Take(2))
-        Assert.Equal(0, WScript.Shell.Registry("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\System\DisableTaskMgr"))
-    End Sub
+        Return message
+    End Function
 End Class

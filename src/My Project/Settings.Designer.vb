@@ -101,7 +101,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("")>
+         Global.System.Configuration.DefaultSettingValueAttribute("NO SERIAL")>
         Public ReadOnly Property sn() As String
             Get
                 Return CType(Me("sn"), String)
