@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Net
 Imports System.Threading
 
 Public Class StartTests
@@ -19,11 +20,20 @@ Public Class StartTests
         Assert.Equal("PLEASE CONTACT ADMINISTRATOR", Start(Sub() Setting("brand", "Unknown")))
     End Sub
 
+    <Fact>
+    Public Sub HomeModeComputesTheSerialOfThisMachineAndEndsInTheRefusal()
+        Dim serial As String = Nothing
+        Assert.Equal("PLEASE CONTACT ADMINISTRATOR", Start(Sub() Setting("sistem", "home"), Sub(f) serial = f.lbl_info.Text))
+        ' serial_number shifts each character of processor id, host name, maker, volume serial and
+        ' clock speed by 25 - 17.
+        Assert.Contains(Dns.GetHostName(), Global.MainPLayer.Function2.AsciiSwitch(serial, -8))
+    End Sub
+
     ''' <summary>
     ''' The program's start with the shipped settings (changed by the given one), until FLoading
-    ''' closes; answers the message that it showed.
+    ''' closes; answers the message that it showed. The form is handed to the look when it shows it.
     ''' </summary>
-    Private Shared Function Start(Optional ByVal settings As Action = Nothing) As String
+    Private Shared Function Start(Optional ByVal settings As Action = Nothing, Optional ByVal look As Action(Of Global.MainPLayer.FLoading) = Nothing) As String
         Dim message As String = Nothing
         Ui.Run(Sub()
                    If settings IsNot Nothing Then settings()
@@ -33,6 +43,7 @@ Public Class StartTests
                                                For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                                    If open.GetType().Name = "MessageBoxForm" Then
                                                        message = GetPrivate(open, "msgbox_text")
+                                                       If look IsNot Nothing Then look(f)
                                                        open.Close()
                                                    End If
                                                Next
