@@ -69,6 +69,7 @@ Partial Class FCategori
         Me.dgvcategori.ReadOnly = True
         Me.dgvcategori.RowHeadersVisible = False
         Me.dgvcategori.RowHeadersWidth = 300
+        Me.dgvcategori.RowTemplate.Height = 26
         Me.dgvcategori.ScrollBars = System.Windows.Forms.ScrollBars.None
         Me.dgvcategori.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgvcategori.ShowCellErrors = False

@@ -128,7 +128,7 @@ Partial Class FDgv
         Me.dgvPlayList.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.Maroon
         Me.dgvPlayList.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dgvPlayList.RowTemplate.DefaultCellStyle.ForeColor = System.Drawing.Color.Yellow
-        Me.dgvPlayList.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5)
+        Me.dgvPlayList.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.dgvPlayList.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.Maroon
         Me.dgvPlayList.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.dgvPlayList.RowTemplate.Height = 33
@@ -292,7 +292,7 @@ Partial Class FDgv
         Me.dgvMovieList.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.Maroon
         Me.dgvMovieList.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dgvMovieList.RowTemplate.DefaultCellStyle.ForeColor = System.Drawing.Color.Yellow
-        Me.dgvMovieList.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5)
+        Me.dgvMovieList.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.dgvMovieList.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.Maroon
         Me.dgvMovieList.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.dgvMovieList.RowTemplate.Height = 30
@@ -410,7 +410,7 @@ Partial Class FDgv
         Me.dgvSongList.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.Maroon
         Me.dgvSongList.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dgvSongList.RowTemplate.DefaultCellStyle.ForeColor = System.Drawing.Color.Yellow
-        Me.dgvSongList.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5)
+        Me.dgvSongList.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.dgvSongList.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.Maroon
         Me.dgvSongList.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.dgvSongList.RowTemplate.Height = 33

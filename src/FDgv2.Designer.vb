@@ -101,7 +101,7 @@ Partial Class FDgv2
         Me.dgvSongList.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.Maroon
         Me.dgvSongList.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dgvSongList.RowTemplate.DefaultCellStyle.ForeColor = System.Drawing.Color.Purple
-        Me.dgvSongList.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5)
+        Me.dgvSongList.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.dgvSongList.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.Maroon
         Me.dgvSongList.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.dgvSongList.RowTemplate.Height = 33

@@ -41,6 +41,7 @@ Partial Class FThirdPlaylist
         Me.dgvPlayList.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(55, Byte), Integer), CType(CType(45, Byte), Integer))
         Me.dgvPlayList.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dgvPlayList.RowTemplate.DefaultCellStyle.ForeColor = System.Drawing.Color.White
+        Me.dgvPlayList.RowTemplate.Height = 27
         Me.dgvPlayList.Size = New System.Drawing.Size(1200, 480)
         Me.dgvPlayList.TabIndex = 0
         '

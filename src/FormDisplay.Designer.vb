@@ -187,7 +187,7 @@ Partial Class formDisplay
 		Me.dgvRunText.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(55, Byte), Integer), CType(CType(45, Byte), Integer))
 		Me.dgvRunText.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.dgvRunText.RowTemplate.DefaultCellStyle.ForeColor = System.Drawing.Color.White
-		Me.dgvRunText.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5)
+		Me.dgvRunText.RowTemplate.DefaultCellStyle.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
 		Me.dgvRunText.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.SystemColors.Highlight
 		Me.dgvRunText.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.SystemColors.HighlightText
 		Me.dgvRunText.RowTemplate.Height = 30
