@@ -2,10 +2,13 @@
 ' moniker GetObject("winmgmts:") and the System.Management types that the program uses (it is
 ' built against these in place of Mono's, whose ManagementObject throws NotImplementedException).
 ' It is not the real thing: it knows two classes and answers them from this machine.
-' Win32_Processor, one per physical processor in /proc/cpuinfo: ProcessorId (family, model and
-' stepping in hex), Manufacturer (vendor_id) and MaxClockSpeed in MHz (cpufreq's top frequency,
-' else "cpu MHz"). Win32_LogicalDisk: drive C: is the root file system, whose VolumeSerialNumber
-' is the file system id that statfs reports (stat -f). Other classes have no instances.
+' Win32_Processor, one per physical processor in /proc/cpuinfo (a block with a "processor" line;
+' Arm names no "physical id", so there each is one): ProcessorId, on x86 family, model and
+' stepping in hex, on Arm implementer, variant, part and revision in hex; Manufacturer, on x86
+' vendor_id, on Arm "CPU implementer"; MaxClockSpeed in MHz on both (cpufreq's top frequency,
+' else "cpu MHz", else 0). Win32_LogicalDisk: drive C: is the root file system, whose
+' VolumeSerialNumber is the file system id that statfs reports (stat -f). Other classes have no
+' instances.
 
 Imports System.Dynamic
 Imports Microsoft.VisualBasic
@@ -90,12 +93,15 @@ Namespace System.Management
                             Dim colon As Integer = line.IndexOf(":"c)
                             If colon > 0 Then cpu(line.Substring(0, colon).Trim()) = line.Substring(colon + 1).Trim()
                         Next
+                        If Not cpu.ContainsKey("processor") Then Continue For
+                        Dim x86 As Boolean = cpu.ContainsKey("vendor_id")
                         Dim speed As Double = Val(If(cpu.ContainsKey("cpu MHz"), cpu("cpu MHz"), ""))
                         Dim maxFreq As String = "/sys/devices/system/cpu/cpu" & cpu("processor") & "/cpufreq/cpuinfo_max_freq"
                         If File.Exists(maxFreq) Then speed = Val(File.ReadAllText(maxFreq)) / 1000
                         sockets(If(cpu.ContainsKey("physical id"), cpu("physical id"), cpu("processor"))) = New ManagementObject(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
-                            {"ProcessorId", String.Format("{0:X2}{1:X2}{2:X2}", CInt(Val(cpu("cpu family"))), CInt(Val(cpu("model"))), CInt(Val(cpu("stepping"))))},
-                            {"Manufacturer", cpu("vendor_id")},
+                            {"ProcessorId", If(x86, String.Format("{0:X2}{1:X2}{2:X2}", CInt(Val(cpu("cpu family"))), CInt(Val(cpu("model"))), CInt(Val(cpu("stepping")))),
+                                String.Format("{0:X2}{1:X}{2:X3}{3:X}", Convert.ToInt32(cpu("CPU implementer"), 16), Convert.ToInt32(cpu("CPU variant"), 16), Convert.ToInt32(cpu("CPU part"), 16), CInt(Val(cpu("CPU revision")))))},
+                            {"Manufacturer", If(x86, cpu("vendor_id"), cpu("CPU implementer"))},
                             {"MaxClockSpeed", CUInt(Math.Round(speed))}})
                     Next
                     found.AddRange(sockets.Values)
