@@ -22,9 +22,9 @@ Public Class FClose
         FLoading.lbl_formmuncul.Text = 7
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' "home" accepts a fixed password and "outlet" the text of lbl_sn; End stops the process,
-        ' so Exit Sub never runs.
-        If FLoading.lbl_sistem.Text = "home" And Me.TextBox1.Text = "CHANGE_ME_PASSWORD" Then
+        ' "home" accepts the passhome setting and "outlet" the text of lbl_sn; End stops the
+        ' process, so Exit Sub never runs.
+        If FLoading.lbl_sistem.Text = "home" And Me.TextBox1.Text = FLoading.passhome Then
             FLoading.close_load()
             Process.Start("cmd", "/c net use * /delete /y")
             Process.Start("cmd", "/c net use * /delete /y")

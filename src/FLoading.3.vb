@@ -57,10 +57,10 @@ Partial Public Class FLoading
                             PlayerDouble.AxShockwaveFlash1.SetVariable("txt_time.text", "UNLIMITED")
                         End If
                     ElseIf txt_control.Text <> "0" Then
-                        ' Both sides are label text. When the clock text compares greater than the
-                        ' stored deadline, standby() runs and txt_control goes back to "0", so the
-                        ' next tick arms a new 15-minute window.
-                        If lbl_jam.Text > txt_control.Text Then
+                        ' The stored deadline is read back as a date. When the clock passes it,
+                        ' standby() runs and txt_control goes back to "0", so the next tick arms a
+                        ' new 15-minute window.
+                        If time_now > CDate(txt_control.Text) Then
                             standby()
                             txt_control.Text = "0"
                         End If

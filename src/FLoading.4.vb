@@ -54,7 +54,7 @@ Partial Public Class FLoading
                     MainPlayer.Visible = True
                     Me.Hide()
 
-                ElseIf txtScreen.Text = 1 And txt_kondisi.Text = 2 Then
+                ElseIf txtScreen.Text = 1 And txt_kondisi.Text <> 1 Then
                     MainPlayer.Show()
                     MainPlayer.Visible = True
                     PlayerSingle.Close()
@@ -87,7 +87,7 @@ Partial Public Class FLoading
                     MainPlayer.Show()
                     MainPlayer.Visible = True
                     Me.Hide()
-                ElseIf txtScreen.Text = 2 And txt_kondisi.Text = 2 Then
+                ElseIf txtScreen.Text = 2 And txt_kondisi.Text <> 1 Then
                     Me.Hide()
                     PlayerDouble.Close()
                     PlayerDouble.Dispose()
@@ -125,7 +125,7 @@ Partial Public Class FLoading
                     MainPlayer.Show()
                     MainPlayer.Visible = True
                     Me.Hide()
-                ElseIf txtScreen.Text = 3 And txt_kondisi.Text = 2 Then
+                ElseIf txtScreen.Text = 3 And txt_kondisi.Text <> 1 Then
                     Me.Hide()
                     PlayerDouble.Close()
                     PlayerDouble.Dispose()

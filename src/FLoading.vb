@@ -139,7 +139,7 @@ Partial Public Class FLoading
 
     Private Sub TreeScreen()
         Dim allscreen As Screen() = Screen.AllScreens
-        If allscreen.Length = 2 Then
+        If allscreen.Length = 3 Then
             Me.Left = allscreen(0).WorkingArea.Width / 2 - Me.Width / 2
             Me.Top = allscreen(0).WorkingArea.Height / 2 - Me.Height / 2
 

@@ -18,7 +18,7 @@ Public Class cIdleTimeStool
             lii.cbSize = Marshal.SizeOf(lii)
             '' call function
             If (GetLastInputInfo(lii)) Then
-                Return TimeSpan.FromMilliseconds(Environment.TickCount - lii.dwTime)
+                Return TimeSpan.FromMilliseconds((Environment.TickCount - lii.dwTime) And &HFFFFFFFFL)
             Else : Return Nothing
             End If
         Catch ex As Exception

@@ -75,8 +75,9 @@ Public Class ExitTests
     End Function
 
     Private Shared Sub HomePasswordOnTheButton()
+        Setting("passhome", "HOME-5678")
         Dim prompt As FClose = ClosePrompt("home")
-        prompt.TextBox1.Text = "CHANGE_ME_PASSWORD"
+        prompt.TextBox1.Text = "HOME-5678"
         prompt.Button1.PerformClick()
     End Sub
 

@@ -77,6 +77,11 @@ Public Class RoomTests
 
                    Sql(Db1, "UPDATE t_room SET jual = 0")
                    Assert.True(Pump(Function() Shown(Of PlayerBody)()))
+
+                   ' Sold again once the player is up and steady.
+                   Assert.True(Pump(Function() Loader.txt_kondisi.Text = "10", 8000))
+                   Sql(Db1, "UPDATE t_room SET jual = 1")
+                   Assert.True(Pump(Function() Shown(Of Global.MainPLayer.MainPlayer)() AndAlso Not Shown(Of PlayerBody)()))
                End Sub)
     End Sub
 
@@ -114,6 +119,11 @@ Public Class RoomTests
                    Assert.InRange(CDate(f.txt_control.Text), Now.AddMinutes(14.9), Now.AddMinutes(15))
                    Assert.True(Pump(Function() Forms.PlayerBody.txt_guest.Text = "CHECK"))
                    Assert.Equal("Unlimited", Forms.PlayerBody.txt_time.Text)
+
+                   ' A deadline armed before midnight on New Year's Eve is still ahead.
+                   f.txt_control.Text = New Date(Now.Year + 1, 1, 1, 0, 5, 0)
+                   Pump(1500)
+                   Assert.Equal("active", Scalar(Db1, "SELECT room_condition FROM t_room"))
 
                    ' Fifteen minutes on: the deadline is passed.
                    f.txt_control.Text = Now.AddSeconds(-1)
@@ -186,6 +196,9 @@ Public Class RoomTests
                    Assert.True(Pump(Function() Shown(Of Global.MainPLayer.MainPlayer)() AndAlso Not Shown(Of FThirdPlaylist)()))
                    Assert.True(Pump(Function() third.AxShockwaveFlash1.Movie = System.Windows.Forms.Application.StartupPath & "\source\promo\promo.swf"))
                    Assert.True(third.Visible)
+                   ' The idle second screen is laid out again, as on two screens.
+                   Assert.True(Pump(Function() Shown(Of FlashTransparent)() AndAlso Shown(Of formDisplay)()))
+                   Assert.True(Forms.formDisplay.Left >= 1280)
                End Sub)
     End Sub
 End Class
