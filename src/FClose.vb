@@ -48,9 +48,12 @@ Public Class FClose
     End Sub
     Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         If e.KeyChar = ChrW(Keys.Return) Then
-            ' Only passhome ends the application here; any other text just closes the prompt.
-            If Me.TextBox1.Text = FLoading.passhome Then
+            ' passhome, or the serial in "outlet", ends the application here as the button does;
+            ' any other text just closes the prompt.
+            If Me.TextBox1.Text = FLoading.passhome Or (FLoading.lbl_sistem.Text = "outlet" And Me.TextBox1.Text = FLoading.lbl_sn.Text) Then
                 FLoading.close_load()
+                Process.Start("cmd", "/c net use * /delete /y")
+                Process.Start("cmd", "/c net use * /delete /y")
                 End
                 Exit Sub
             End If

@@ -12,6 +12,7 @@ Public Class FHelp
             PlayerDouble.txtSearchSong.Focus()
         End If
         FLoading.lbl_formmuncul.Text = 0
+        If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
         Me.Dispose()
 
     End Sub

@@ -14,6 +14,7 @@ Public Class FKey
             PlayerDouble.txtSearchSong.Focus()
         End If
         FLoading.lbl_formmuncul.Text = 0
+        Me.BackgroundImage.Dispose()
         Me.Dispose()
     End Sub
     Private Sub FKey_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

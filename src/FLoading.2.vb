@@ -494,8 +494,7 @@ Partial Public Class FLoading
         queryd = "select cbonus_time from mst_trxroom where croom_name=@room"
         querye = "select lcheckin from mst_trxroom where croom_name=@room"
 
-        ' Any failure here is swallowed. The connection is then never closed, since the close only
-        ' runs on the success path.
+        ' Any failure here is swallowed, and the catch closes the connection.
         Try
             If conn.State = ConnectionState.Closed Then
                 conn.Open()
@@ -535,7 +534,7 @@ Partial Public Class FLoading
                 conn = Nothing
             End If
         Catch ex As Exception
-
+            conn.Dispose()
         End Try
 
     End Sub

@@ -372,13 +372,12 @@ Partial Public Class FLoading
                 End If
             End If
 
-            ' Clearing the command and song id makes each remote command run once. This line is
-            ' inside the Try, so if a handler throws, the row is not cleared and the same code is
-            ' read again on the next call.
+            ' Clearing the command and song id makes each remote command run once; a handler that
+            ' throws has the row cleared in the catch, so it is not read again on the next call.
             SQL = "UPDATE t_room SET id_remote = 0, lagu_id = 0 WHERE room_id = '" & txtIdroom.Text & "'"
             ExecuteNonQuery(SQL)
         Catch ex As Exception
-
+            ExecuteNonQuery("UPDATE t_room SET id_remote = 0, lagu_id = 0 WHERE room_id = @room", "@room", txtIdroom.Text)
         End Try
     End Sub
 

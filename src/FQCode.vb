@@ -13,6 +13,8 @@ Public Class FQCode
         Dim b As Bitmap
         b = New Bitmap(d)
         b.Save("QRCode.jpg")
+        b.Dispose()
+        d.Dispose()
         PictureBox1.ImageLocation = "QRCode.jpg"
     End Sub
 
@@ -28,6 +30,8 @@ Public Class FQCode
         Dim b As Bitmap
         b = New Bitmap(d)
         b.Save("QRCode.jpg")
+        b.Dispose()
+        d.Dispose()
         PictureBox1.ImageLocation = "QRCode.jpg"
     End Sub
 
