@@ -345,9 +345,15 @@ Partial Public Class PlayerDouble
 
 
             End If
-            ' The count comes from dgvSongList for every panel, including movielist.
-            lbl_count.Text = dgvSongList.RowCount
-            tryslidersonglist()
+            ' The movie panel has its own grid and slider, so its count must come from
+            ' dgvMovieList.
+            If txtPnlSongPlay.Text = "movielist" Then
+                lbl_count.Text = dgvMovieList.RowCount
+                tryslidermovielist()
+            Else
+                lbl_count.Text = dgvSongList.RowCount
+                tryslidersonglist()
+            End If
 
         Catch ex As Exception
 

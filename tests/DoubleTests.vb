@@ -198,6 +198,18 @@ Public Class DoubleTests
     End Sub
 
     <Fact>
+    Public Sub SearchByOnTheMovieListKeepsTheMovieCountAndSlots()
+        Ui.Run(Sub()
+                   Sql(Db1, "INSERT INTO t_movie (title, artist, path) VALUES ('Intro', 'Band', @p0), ('Outro', 'Band', @p0)", "\movie\intro.wav")
+                   AddSong("Lonely", "Akon", "\pop\lonely.wav")
+                   Dim player As PlayerDouble = Screen2()
+                   player.AxShockwaveFlash1.RaiseFSCommand("movie", "")
+                   player.AxShockwaveFlash1.RaiseFSCommand("artist", "")
+                   Assert.Equal({"2", "Intro"}, {player.lbl_count.Text, player.AxShockwaveFlash1.GetVariable("atxt1.text")})
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RequestPlaysOnAnIdlePlayerThenQueuesAndTheTickersShowNowAndNext()
         Ui.Run(Sub()
                    AddSong("Love Song", "Adele", "\pop\love.wav", 30)
