@@ -23,7 +23,7 @@ Public Class FDgv
     Private Sub FDgv_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' IndexOf on a Char is case-sensitive, so only the listed characters and Backspace move
         ' focus.
-        If "ABCDEFGHIJKLMNPQRSTUVWXYZ1234567890".IndexOf(e.KeyChar) >= 0 Or e.KeyChar = ControlChars.Back Then
+        If "ABCDEFGHIJKLMNOPQRSTUVWXYZ1234567890".IndexOf(e.KeyChar) >= 0 Or e.KeyChar = ControlChars.Back Then
             PlayerDouble.txtSearchSong.Focus()
 
         End If

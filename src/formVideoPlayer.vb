@@ -71,6 +71,8 @@ Public Class formVideoPlayer
                 PlayerDouble.txtSearchSong.Focus()
             Case "N"
                 PlayerDouble.txtSearchSong.Focus()
+            Case "O"
+                PlayerDouble.txtSearchSong.Focus()
             Case "P"
                 PlayerDouble.txtSearchSong.Focus()
             Case "Q"

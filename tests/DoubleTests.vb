@@ -210,6 +210,18 @@ Public Class DoubleTests
     End Sub
 
     <Fact>
+    Public Sub EveryLetterTypedOnTheVideoWindowGoesToTheSearchBox()
+        Ui.Run(Sub()
+                   Dim player As PlayerDouble = Screen2()
+                   For Each letter As Char In "ABCDEFGHIJKLMNOPQRSTUVWXYZ"
+                       Video.Focus()
+                       CallPrivate(Video, "formVideoPlayer_KeyPress", Video, New KeyPressEventArgs(letter))
+                       Assert.True(player.txtSearchSong.Focused, letter)
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RequestPlaysOnAnIdlePlayerThenQueuesAndTheTickersShowNowAndNext()
         Ui.Run(Sub()
                    AddSong("Love Song", "Adele", "\pop\love.wav", 30)
