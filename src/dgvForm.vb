@@ -72,8 +72,8 @@ Public Class dgvForm
     End Sub
 
     Private Sub dgvSongList_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvSongList.CellClick
-        ' Stores the zero-based index as text.
-        PlayerDouble.lblLastRow.Text = dgvSongList.CurrentRow.Index
+        ' Stores the zero-based index as text; an empty grid has no current row to store.
+        If dgvSongList.CurrentRow IsNot Nothing Then PlayerDouble.lblLastRow.Text = dgvSongList.CurrentRow.Index
     End Sub
 
 End Class
