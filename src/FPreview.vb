@@ -45,11 +45,12 @@ Public Class FPreview
             ElseIf e.command = "repeat" Then
                 AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = 0
             ElseIf e.command = "pause" Then
-                ' Toggles: any state but "play", "kosong" included, resumes playback.
+                ' Toggles between "play" and "pause"; after a stop ("kosong") it does nothing, so the
+                ' next play reloads lbl_path.
                 If Label1.Text = "play" Then
                     Label1.Text = "pause"
                     AxWindowsMediaPlayer1.Ctlcontrols.pause()
-                Else
+                ElseIf Label1.Text = "pause" Then
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                     Label1.Text = "play"
                 End If

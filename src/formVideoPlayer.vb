@@ -30,10 +30,10 @@ Public Class formVideoPlayer
             Case Keys.F16
                 PlayerDouble.txtSearchSong.Focus()
         End Select
-        If e.Control And e.KeyCode = Keys.A Or Keys.B Or Keys.C Or Keys.D Or Keys.E Or Keys.F Or Keys.G Or Keys.H Or Keys.I Or Keys.J Or Keys.K Or Keys.L Or Keys.M Or Keys.N Or Keys.O Or Keys.P Or Keys.Q Or Keys.R Or Keys.S Or Keys.T Or Keys.U Or Keys.V Or Keys.W Or Keys.X Or Keys.Y Or Keys.Z Then
+        If e.Control And e.KeyCode >= Keys.A And e.KeyCode <= Keys.Z Then
             PlayerDouble.txtSearchSong.Focus()
         End If
-        If e.Alt And e.KeyCode = Keys.A Or Keys.B Or Keys.C Or Keys.D Or Keys.E Or Keys.F Or Keys.G Or Keys.H Or Keys.I Or Keys.J Or Keys.K Or Keys.L Or Keys.M Or Keys.N Or Keys.O Or Keys.P Or Keys.Q Or Keys.R Or Keys.S Or Keys.T Or Keys.U Or Keys.V Or Keys.W Or Keys.X Or Keys.Y Or Keys.Z Then
+        If e.Alt And e.KeyCode >= Keys.A And e.KeyCode <= Keys.Z Then
             PlayerDouble.txtSearchSong.Focus()
         End If
     End Sub
