@@ -231,7 +231,7 @@ Partial Public Class PlayerBody
             If (lcCatName = "1") Then
                 sqlQRY = "SELECT title1, singer1, path, vol, vocal, category, hits, popular, lagu_id  FROM t_lagu where " & lcTextBy1 & " Like @search or " & lcTextBy2 & " Like @search limit 1000 "
             Else
-                sqlQRY = "SELECT title1, singer1, path, vol, vocal, category, hits, popular, lagu_id  from t_lagu where " & lcTextBy1 & " Like @search or " & lcTextBy2 & " Like @search AND category = @category limit 1000 "
+                sqlQRY = "SELECT title1, singer1, path, vol, vocal, category, hits, popular, lagu_id  from t_lagu where (" & lcTextBy1 & " Like @search or " & lcTextBy2 & " Like @search) AND category = @category limit 1000 "
             End If
 
             ' File ini berisi daftar semua lagu karaoke yang ada di server --- sbg list menu karaoke

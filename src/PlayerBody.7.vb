@@ -273,7 +273,7 @@ Partial Public Class PlayerBody
         Try
             If FLoading.txtcat.Text = "2" Then
                 FLoading.txtcategory.Text += 1
-                If FLoading.txtcategory.Text = "8" Then
+                If FLoading.txtcategory.Text >= 8 Then
                     FLoading.txtcategory.Text = "8"
                 End If
             End If

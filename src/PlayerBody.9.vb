@@ -97,19 +97,19 @@ Partial Public Class PlayerBody
                     CheckPlay = True
                     CheckPause = False
                 End If
+            End If
 
-                If FLoading.txtcat.Text = "2" Then
-                    FCategori.Close()
-                    FCategori.Dispose()
-                    FCategori = Nothing
-                    txtCategory.Text = FLoading.txtcategory.Text
-                    timercat2.Start()
-                    category()
-                    FLoading.txtcat.Text = "1"
-                    txtSearchSong.Enabled = True
-                    txtSearchSong.Focus()
+            If FLoading.txtcat.Text = "2" Then
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
+                txtCategory.Text = FLoading.txtcategory.Text
+                timercat2.Start()
+                category()
+                FLoading.txtcat.Text = "1"
+                txtSearchSong.Enabled = True
+                txtSearchSong.Focus()
 
-                End If
             End If
         Catch ex As Exception
 

@@ -135,6 +135,14 @@ Public Class SongTests
                    Assert.True(picker.IsDisposed)
                    Assert.Equal("1", Loader.txtcat.Text)
                    Assert.Equal(WMPPlayState.wmppsUndefined, Video.wmpKaraoke.playState)
+
+                   ' Enter on the queue closes an open picker too.
+                   Key(body, Keys.Control Or Keys.L)
+                   picker = Global.MainPLayer.My.MyProject.Forms.FCategori
+                   Key(body, Keys.Control Or Keys.F)
+                   Key(body, Keys.Enter)
+                   Assert.True(picker.IsDisposed)
+                   Assert.Equal("1", Loader.txtcat.Text)
                End Sub)
     End Sub
 

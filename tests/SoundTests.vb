@@ -69,6 +69,13 @@ Public Class SoundTests
                    body.vol_mute()
                    Assert.Equal("95", body.lblNoSound.Text)
                    Assert.Equal(0.95, Master, 3)
+                   ' Mute with the category picker open keeps the category within 1 to 8.
+                   Key(body, Keys.Control Or Keys.I)
+                   For i As Integer = 1 To 8
+                       Key(body, Keys.Right)
+                   Next
+                   body.vol_mute()
+                   Assert.Equal("8", Loader.txtcategory.Text)
                End Sub)
         Ui.Run(Sub()
                    Dim flash As AxShockwaveFlashObjects.AxShockwaveFlash = Screen2().AxShockwaveFlash1
