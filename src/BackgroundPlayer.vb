@@ -91,6 +91,7 @@ Public Class BackgroundPlayer
     ''' a new name also replaces the idle image.
     ''' </summary>
     Private Sub txtBgName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBgName.TextChanged
+        Dim oldImage As Image = Me.BackgroundImage
         If Me.txtBgName.Text = "songlist" Then
             Me.BackgroundImage = System.Drawing.Bitmap.FromFile(Me.BgSonglist1)
             SelectBitmap(CType(Me.BackgroundImage, Bitmap))
@@ -110,9 +111,12 @@ Public Class BackgroundPlayer
             Me.BackgroundImage = System.Drawing.Bitmap.FromFile(Me.BgNewlist1)
             SelectBitmap(CType(Me.BackgroundImage, Bitmap))
         End If
+        ' The replaced image is released, so its file is not kept open.
+        If oldImage IsNot Nothing AndAlso oldImage IsNot Me.BackgroundImage Then oldImage.Dispose()
     End Sub
 
     Private Sub txtPanelStatus_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPanelStatus.TextChanged
+        Dim oldImage As Image = Me.BackgroundImage
         ' "hide" shows the idle panel and "show" restores the image for the current txtBgName; any
         ' other value changes nothing.
         If Me.txtPanelStatus.Text = "hide" Then
@@ -139,6 +143,7 @@ Public Class BackgroundPlayer
                 SelectBitmap(CType(Me.BackgroundImage, Bitmap))
             End If
         End If
+        If oldImage IsNot Nothing AndAlso oldImage IsNot Me.BackgroundImage Then oldImage.Dispose()
 
     End Sub
 End Class

@@ -546,6 +546,7 @@ Partial Public Class PlayerBody
         ' getMacAddress also runs outside the Try, so any failure in it reaches the caller before
         ' anything is written.
         Dim macadd As String = getMacAddress()
+        Dim sqlConnection1 As System.Data.Common.DbConnection = New MySql.Data.MySqlClient.MySqlConnection(cnStringbilling)
         ' Only MySqlException is caught here. Any other exception from opening the connection or
         ' running the insert reaches the caller.
         Try
@@ -558,7 +559,6 @@ Partial Public Class PlayerBody
             nos = 0 'qty
 
 
-            Dim sqlConnection1 As System.Data.Common.DbConnection = New MySql.Data.MySqlClient.MySqlConnection(cnStringbilling)
             If sqlConnection1.State = ConnectionState.Closed Then
                 sqlConnection1.Open()
             End If
@@ -576,17 +576,16 @@ Partial Public Class PlayerBody
             cmd.CommandText = cmdText
             cmd.Parameters.AddWithValue("@room_name", nm)
             cmd.ExecuteNonQuery()
-            ' The connection is closed and disposed only after a successful insert, and only if it
-            ' is still open.
+        Catch myerror As MySql.Data.MySqlClient.MySqlException
+
+        Finally
+            ' The connection is closed and disposed whether or not the insert succeeded, if it is
+            ' still open.
             If sqlConnection1.State = ConnectionState.Open Then
                 sqlConnection1.Close()
                 sqlConnection1.Dispose()
                 sqlConnection1 = Nothing
             End If
-
-
-        Catch myerror As MySql.Data.MySqlClient.MySqlException
-
         End Try
 
     End Sub
