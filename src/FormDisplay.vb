@@ -109,38 +109,38 @@ Public Class formDisplay
 	Private Sub DatagridRunningText()
 		Try
 			Using koneksi As MySqlConnection = New MySqlConnection("server=" & txthostaddress.Text _
-																& ";User Id=" & FLoading.lbl_user.Text _
-																& ";password=" & FLoading.lbl_pass.Text _
-																& ";database=" & FLoading.lbl_db2.Text & "")
-				If koneksi.State = ConnectionState.Closed Then
-					koneksi.Open()
+															& ";User Id=" & FLoading.lbl_user.Text _
+															& ";password=" & FLoading.lbl_pass.Text _
+															& ";database=" & FLoading.lbl_db2.Text & "")
+			If koneksi.State = ConnectionState.Closed Then
+				koneksi.Open()
+			End If
+
+			sqlQRY = "SELECT runtext_desc FROM mst_runtext"
+			dart = New MySqlDataAdapter(sqlQRY, koneksi)
+			dsrt = New DataSet
+			dart.Fill(dsrt, "mst_runtext")
+			dtrtSource = dsrt.Tables("mst_runtext")
+
+			dgvRunText.DataSource = dtrtSource
+			Dim Index As Integer
+			Dim Col As Integer = dgvRunText.Rows.Count - 1
+			Index = 0
+			For Each row As DataGridViewRow In dgvRunText.Rows
+				If row.Index < dgvRunText.Rows.Count Then
+					' RunText is never cleared here, so each call appends every row again, each
+					' followed by 150 spaces.
+					RunText &= row.Cells(Index).Value.ToString & Space(150)
+				ElseIf row.Index = dgvRunText.Rows.Count Then
+					Exit For
 				End If
+			Next
+			TimerRunText.Start()
+			TimerRunText.Interval = 100
 
-				sqlQRY = "SELECT runtext_desc FROM mst_runtext"
-				dart = New MySqlDataAdapter(sqlQRY, koneksi)
-				dsrt = New DataSet
-				dart.Fill(dsrt, "mst_runtext")
-				dtrtSource = dsrt.Tables("mst_runtext")
-
-				dgvRunText.DataSource = dtrtSource
-				Dim Index As Integer
-				Dim Col As Integer = dgvRunText.Rows.Count - 1
-				Index = 0
-				For Each row As DataGridViewRow In dgvRunText.Rows
-					If row.Index < dgvRunText.Rows.Count Then
-						' RunText is never cleared here, so each call appends every row again, each
-						' followed by 150 spaces.
-						RunText &= row.Cells(Index).Value.ToString & Space(150)
-					ElseIf row.Index = dgvRunText.Rows.Count Then
-						Exit For
-					End If
-				Next
-				TimerRunText.Start()
-				TimerRunText.Interval = 100
-
-				If koneksi.State = ConnectionState.Open Then
-					koneksi.Close()
-				End If
+			If koneksi.State = ConnectionState.Open Then
+				koneksi.Close()
+			End If
 			End Using
 		Catch ex As Exception
 
