@@ -213,7 +213,7 @@ Partial Public Class PlayerDouble
 
     Private Sub spasi()
         If FLoading.txtcat.Text = "1" Then
-            txtSearchSong.Text &= ""
+            txtSearchSong.Text &= " "
             txtSearchSong.Select(txtSearchSong.Text.Length, 0)
         End If
     End Sub
@@ -391,20 +391,20 @@ Partial Public Class PlayerDouble
                     CheckPause = False
 
                 End If
+            End If
 
-                'keluar category menu
-                If FLoading.txtcat.Text = "2" Then
-                    FCategori.Close()
-                    FCategori.Dispose()
-                    FCategori = Nothing
-                    txtCategory.Text = FLoading.txtcategory.Text
-                    timercat2.Start()
-                    category()
-                    FLoading.txtcat.Text = "1"
+            'keluar category menu
+            If FLoading.txtcat.Text = "2" Then
+                FCategori.Close()
+                FCategori.Dispose()
+                FCategori = Nothing
+                txtCategory.Text = FLoading.txtcategory.Text
+                timercat2.Start()
+                category()
+                FLoading.txtcat.Text = "1"
 
-                    txtSearchSong.Enabled = True
-                    txtSearchSong.Focus()
-                End If
+                txtSearchSong.Enabled = True
+                txtSearchSong.Focus()
             End If
             ' Row 0 is read again after the deletion. With an empty playlist this raises, and the
             ' Catch ends the method quietly.

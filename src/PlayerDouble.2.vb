@@ -107,8 +107,7 @@ Partial Public Class PlayerDouble
     'DISPLAY 2 LAYAR/MONITOR
     Private Sub TwoScreen()
         Dim monitors As Screen() = Screen.AllScreens
-        ' The Else branch covers one monitor and three or more. Both branches read monitors(1), so
-        ' at least two monitors must be attached.
+        ' With a single monitor no window is placed: both branches read monitors(1).
         If monitors.Length = 2 Then 'ada berapa monitor yg terhubung dengan PC?
 
             ' Positions are measured from the virtual desktop origin, so this centres only when
@@ -127,7 +126,7 @@ Partial Public Class PlayerDouble
             formDisplay.Left = monitors(0).Bounds.Width + (monitors(1).WorkingArea.Width / 2) - (formDisplay.Width / 2)
             formDisplay.Top = (monitors(1).WorkingArea.Height / 2) - (formDisplay.Height / 2)
 
-        Else
+        ElseIf monitors.Length > 2 Then
 
             ' These are the same placements as the two-monitor branch. The third-screen windows
             ' below are added to them.
@@ -143,14 +142,14 @@ Partial Public Class PlayerDouble
             formDisplay.Top = (monitors(1).WorkingArea.Height / 2) - (formDisplay.Height / 2)
 
             FThirdScreen.Show()
-            ' These fixed coordinates do not follow the monitor sizes read above.
-            FThirdScreen.Location = New Point(2560, 0)
+            ' The third monitor is taken to start right after the first two.
+            FThirdScreen.Location = New Point(monitors(0).Bounds.Width + monitors(1).Bounds.Width, 0)
 
             FThirdPlaylist.Show()
             ' TopMost keeps the playlist above other windows, including FThirdScreen, which is
             ' shown just before it.
             FThirdPlaylist.TopMost = True
-            FThirdPlaylist.Location = New Point(2600, 192)
+            FThirdPlaylist.Location = New Point(monitors(0).Bounds.Width + monitors(1).Bounds.Width + 40, 192)
         End If
     End Sub
 

@@ -442,11 +442,12 @@ Partial Public Class PlayerDouble
         End If
 
         ' playlist() runs first so the queue grid is the active view. The current cell moves up
-        ' one row in the same column and stops at row 0. The new row index and that row's Cells(9)
-        ' value are mirrored into FLoading.lbl_selected and playlist_id.
+        ' one row in the same column and stops at row 0; an empty queue has no current cell. The
+        ' new row index and that row's Cells(9) value are mirrored into FLoading.lbl_selected and
+        ' playlist_id.
         If e.command = "atas_playlist" Then
             playlist()
-            If FDgv3.dgvPlayList.CurrentCell.RowIndex > 0 Then
+            If FDgv3.dgvPlayList.CurrentCell IsNot Nothing AndAlso FDgv3.dgvPlayList.CurrentCell.RowIndex > 0 Then
                 FDgv3.dgvPlayList.CurrentCell = FDgv3.dgvPlayList(FDgv3.dgvPlayList.CurrentCell.ColumnIndex, FDgv3.dgvPlayList.CurrentCell.RowIndex - 1)
                 FLoading.lbl_selected.Text = FDgv3.dgvPlayList.CurrentCell.RowIndex
                 FLoading.playlist_id.Text = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(9).Value
@@ -455,7 +456,7 @@ Partial Public Class PlayerDouble
         ' Same as atas_playlist, moving down and stopping at the last row (RowCount - 1).
         If e.command = "bawah_playlist" Then
             playlist()
-            If FDgv3.dgvPlayList.CurrentCell.RowIndex < FDgv3.dgvPlayList.RowCount - 1 Then
+            If FDgv3.dgvPlayList.CurrentCell IsNot Nothing AndAlso FDgv3.dgvPlayList.CurrentCell.RowIndex < FDgv3.dgvPlayList.RowCount - 1 Then
                 FDgv3.dgvPlayList.CurrentCell = FDgv3.dgvPlayList(FDgv3.dgvPlayList.CurrentCell.ColumnIndex, FDgv3.dgvPlayList.CurrentCell.RowIndex + 1)
                 FLoading.lbl_selected.Text = FDgv3.dgvPlayList.CurrentCell.RowIndex
                 FLoading.playlist_id.Text = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(9).Value
@@ -629,10 +630,14 @@ Partial Public Class PlayerDouble
         End If
 
         ' Row 0 is read after prior_playlist() so the next-song label reflects the reordered
-        ' queue.
+        ' queue, or "No Song" when the queue is empty.
         If e.command = "prior" Then
             FLoading.prior_playlist()
-            formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
+            If FDgv3.dgvPlayList.Rows.Count() > 0 Then
+                formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
+            Else
+                formVideoPlayer.txtLblNextSongs2.Text = "No Song"
+            End If
         End If
         If e.command = "nilai" Then score()
         If e.command = "call" Then callwaiter()

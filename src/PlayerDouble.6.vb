@@ -151,10 +151,13 @@ Partial Public Class PlayerDouble
 
             Case Keys.PageUp
                 If FLoading.lbl_remote.Text = 1 Then
-                    ' After moving the queue, the label is read from row 0 with no empty-queue
-                    ' check.
+                    ' After moving the queue, the label shows row 0, or "No Song" on an empty queue.
                     FLoading.prior_playlist()
-                    formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
+                    If FDgv3.dgvPlayList.Rows.Count > 0 Then
+                        formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
+                    Else
+                        formVideoPlayer.txtLblNextSongs2.Text = "No Song"
+                    End If
                 End If
 
             Case Keys.PageDown
@@ -376,7 +379,11 @@ Partial Public Class PlayerDouble
             ElseIf FLoading.lbl_remote.Text = 2 Then
                 If txtPnlSongPlay.Text = "playlist" Then
                     FLoading.prior_playlist()
-                    formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
+                    If FDgv3.dgvPlayList.Rows.Count > 0 Then
+                        formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
+                    Else
+                        formVideoPlayer.txtLblNextSongs2.Text = "No Song"
+                    End If
                 Else
 
                 End If

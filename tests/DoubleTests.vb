@@ -243,6 +243,25 @@ Public Class DoubleTests
     End Sub
 
     <Fact>
+    Public Sub OnAnEmptyQueueItsCommandsAndKeysShowNoNextSong()
+        Ui.Run(Sub()
+                   Dim player As PlayerDouble = Screen2()
+                   For Each command As String In {"atas_playlist", "bawah_playlist", "prior"}
+                       player.AxShockwaveFlash1.RaiseFSCommand(command, "")
+                   Next
+                   Key(player, Keys.PageUp)
+                   Assert.Equal("No Song", Video.txtLblNextSongs2.Text)
+               End Sub)
+        Ui.Run(Sub()
+                   Setting("remote", "2")
+                   Dim player As PlayerDouble = Screen2()
+                   Key(player, Keys.Control Or Keys.F)
+                   Key(player, Keys.Control Or Keys.S)
+                   Assert.Equal("No Song", Video.txtLblNextSongs2.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PlayOnTheQueuePlaysTheEntryUnderTheCursorAndTakesThatOneOut()
         Ui.Run(Sub()
                    Dim player As PlayerDouble = PlayingWithQueue("Intro", "One", "Two", "Three")
