@@ -498,7 +498,7 @@ Partial Public Class PlayerDouble
                 lblNoSound.Text = SVol
                 SetVol()
                 lnVolPos = 0
-                AxShockwaveFlash1.SetVariable("txt_mute.text", 1)
+                AxShockwaveFlash1.SetVariable("txt_mute.text", 2)
                 AxShockwaveFlash1.SetVariable("txt_vol.text", lblNoSound.Text)
             End If
 

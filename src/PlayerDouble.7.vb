@@ -187,9 +187,8 @@ Partial Public Class PlayerDouble
 
             lbl_count.Text = dgvMovieList.RowCount
 
-            ' This throws when the movie list has no rows. The Catch then skips the final Flash
-            ' update below.
-            dgvMovieList.Rows(0).Selected = True
+            ' An empty movie list has no row to select.
+            If dgvMovieList.RowCount > 0 Then dgvMovieList.Rows(0).Selected = True
 
             AxShockwaveFlash1.SetVariable("txt1_text.text", 1)
         Catch ex As Exception

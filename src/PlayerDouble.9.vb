@@ -124,17 +124,19 @@ Partial Public Class PlayerDouble
     End Sub
     Public Sub vol_mute()
         Try
+            ' lblNoSound is left unchanged, so the next vol_up or vol_down continues from the
+            ' stored level. Flash shows volume 0 and txt_mute 1 while muted, the level and 2 after.
             If mutenya = 1 Then
                 formVideoPlayer.AxWMPvideo.settings.mute = False
                 mutenya = 0
+                AxShockwaveFlash1.SetVariable("txt_vol.text", lblNoSound.Text)
+                AxShockwaveFlash1.SetVariable("txt_mute.text", 2)
             ElseIf mutenya = 0 Then
                 formVideoPlayer.AxWMPvideo.settings.mute = True
                 mutenya = 1
+                AxShockwaveFlash1.SetVariable("txt_vol.text", 0)
+                AxShockwaveFlash1.SetVariable("txt_mute.text", 1)
             End If
-            ' lblNoSound is left unchanged, so the next vol_up or vol_down continues from the
-            ' stored level. A volume change sends txt_mute as 2, and this toggle sends it as 1.
-            AxShockwaveFlash1.SetVariable("txt_vol.text", 0)
-            AxShockwaveFlash1.SetVariable("txt_mute.text", 1)
         Catch ex As Exception
         End Try
     End Sub
@@ -149,18 +151,15 @@ Partial Public Class PlayerDouble
     Private Sub kiri()
         If FLoading.txtcat.Text = "2" Then
             txtCategory.Text = txtCategory.Text - 1
-            ' Flash is given the new value before the clamp to 1 below runs.
-            AxShockwaveFlash1.SetVariable("kategory.text", txtCategory.Text)
             If txtCategory.Text <= 1 Then txtCategory.Text = 1
+            ' Flash is given the value after the clamp to 1.
+            AxShockwaveFlash1.SetVariable("kategory.text", txtCategory.Text)
             FLoading.txtcategory.Text = txtCategory.Text
         End If
     End Sub
     Private Sub kanan()
         If FLoading.txtcat.Text = "2" Then
             txtCategory.Text = txtCategory.Text + 1
-            ' Flash is given the new value before the clamp to 8 below runs, so the category range
-            ' stays 1 to 8.
-            AxShockwaveFlash1.SetVariable("kategory.text", txtCategory.Text)
             If txtPnlSongPlay.Text = "movielist" Then
                 If txtCategory.Text >= 8 Then
                     txtCategory.Text = 8
@@ -170,6 +169,8 @@ Partial Public Class PlayerDouble
                     txtCategory.Text = 8
                 End If
             End If
+            ' Flash is given the value after the clamp to 8, so the category range stays 1 to 8.
+            AxShockwaveFlash1.SetVariable("kategory.text", txtCategory.Text)
             FLoading.txtcategory.Text = txtCategory.Text
         End If
     End Sub
