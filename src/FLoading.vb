@@ -156,13 +156,14 @@ Partial Public Class FLoading
             formDisplay.Top = allscreen(1).WorkingArea.Height / 2 - formDisplay.Height / 2
 
             FThirdScreen.Show()
-            FThirdScreen.Location = New Point(2560, 0)
+            ' The third monitor is taken to start right after the first two.
+            FThirdScreen.Location = New Point(allscreen(0).Bounds.Width + allscreen(1).Bounds.Width, 0)
 
             FThirdPlaylist.Show()
             ' TopMost keeps the playlist above FThirdScreen, which was shown just before it on the
             ' same screen.
             FThirdPlaylist.TopMost = True
-            FThirdPlaylist.Location = New Point(2600, 192)
+            FThirdPlaylist.Location = New Point(allscreen(0).Bounds.Width + allscreen(1).Bounds.Width + 40, 192)
         End If
     End Sub
 

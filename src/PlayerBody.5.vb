@@ -127,9 +127,13 @@ Partial Public Class PlayerBody
                 If FLoading.lbl_remote.Text = "1" Then
                     If txtPnlSongPlay.Text = "playlist" Then
                         FLoading.prior_playlist()
-                        ' Rows(0) is read right after prior_playlist, so the playlist grid must
-                        ' still have a row here or this line throws.
-                        PlayerSingle.txtLblNextSongs.Text = dgvPlayList.Rows(0).Cells(1).Value
+                        ' Row 0 is read right after prior_playlist, or "No Song" on an empty
+                        ' playlist.
+                        If dgvPlayList.Rows.Count > 0 Then
+                            PlayerSingle.txtLblNextSongs.Text = dgvPlayList.Rows(0).Cells(1).Value
+                        Else
+                            PlayerSingle.txtLblNextSongs.Text = "No Song"
+                        End If
                     End If
                 End If
             Case Keys.Next
@@ -335,9 +339,12 @@ Partial Public Class PlayerBody
             ElseIf FLoading.lbl_remote.Text = "2" Then
                 If txtPnlSongPlay.Text = "playlist" Then
                     FLoading.prior_playlist()
-                    ' Same as PageUp in layout 1: the grid needs at least one row after
-                    ' prior_playlist.
-                    PlayerSingle.txtLblNextSongs.Text = dgvPlayList.Rows(0).Cells(1).Value
+                    ' Same as PageUp in layout 1.
+                    If dgvPlayList.Rows.Count > 0 Then
+                        PlayerSingle.txtLblNextSongs.Text = dgvPlayList.Rows(0).Cells(1).Value
+                    Else
+                        PlayerSingle.txtLblNextSongs.Text = "No Song"
+                    End If
                 End If
             End If
         End If

@@ -64,7 +64,7 @@ Partial Public Class PlayerDouble
                 cnbilling.Close()
             End If
         Catch ex As MySqlException
-
+            cnbilling.Close()
 
         End Try
     End Sub
@@ -107,7 +107,7 @@ Partial Public Class PlayerDouble
                 cnbilling.Close()
             End If
         Catch ex As MySqlException
-
+            cnbilling.Close()
 
         End Try
 

@@ -99,6 +99,17 @@ Public Class QueueTests
                    Assert.Equal("Two", body.lblNextSong.Text)
                    Assert.Equal("Two,Three,One", Scalar(Db1, "SELECT GROUP_CONCAT(title1 ORDER BY seq_id) FROM t_playlist"))
                End Sub)
+        ' On an empty queue both keys show that no song is next.
+        Ui.Run(Sub()
+                   Dim body As PlayerBody = Screen1()
+                   Key(body, Keys.Control Or Keys.F)
+                   Key(body, Keys.PageUp)
+                   Assert.Equal("No Song", Video.txtLblNextSongs.Text)
+                   Loader.lbl_remote.Text = "2"
+                   Video.txtLblNextSongs.Text = ""
+                   Key(body, Keys.Control Or Keys.S)
+                   Assert.Equal("No Song", Video.txtLblNextSongs.Text)
+               End Sub)
     End Sub
 
     <Fact>
