@@ -622,7 +622,7 @@ Partial Public Class PlayerDouble
         ' Song" when the queue is empty.
         If e.command = "del" Then
             FLoading.del_playlist()
-            If FDgv3.dgvPlayList.Rows.Count() > 0 Then
+            If FDgv3.dgvPlayList.Rows.Count > 0 Then
                 formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
             Else
                 formVideoPlayer.txtLblNextSongs2.Text = "No Song"
@@ -633,7 +633,7 @@ Partial Public Class PlayerDouble
         ' queue, or "No Song" when the queue is empty.
         If e.command = "prior" Then
             FLoading.prior_playlist()
-            If FDgv3.dgvPlayList.Rows.Count() > 0 Then
+            If FDgv3.dgvPlayList.Rows.Count > 0 Then
                 formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
             Else
                 formVideoPlayer.txtLblNextSongs2.Text = "No Song"
