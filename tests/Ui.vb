@@ -143,7 +143,7 @@ Public Module Ui
 
     ''' <summary>
     ''' Screen 1 up behind the licence check for room 1, the way the "active" screen-1 branch of
-    ''' FLoading's tm_db_Tick brings it (FLoading.4.vb). The room poll is stopped: the test moves it.
+    ''' FLoading's tm_db_Tick brings it (FLoading.RoomState.vb). The room poll is stopped: the test moves it.
     ''' </summary>
     Public Function Screen1() As PlayerBody
         Dim f As FLoading = BehindCheck()
