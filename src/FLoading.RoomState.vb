@@ -318,7 +318,7 @@ Partial Public Class FLoading
                         MainPlayer.Show()
                         MainPlayer.Visible = True
 
-                        TreeScreen()
+                        ThreeScreen()
                         FThirdScreen.AxShockwaveFlash1.Movie = promo_playlist
                         FThirdScreen.AxShockwaveFlash1.AllowFullScreen = True
                         FThirdScreen.AxShockwaveFlash1.Play()
@@ -369,7 +369,7 @@ Partial Public Class FLoading
                             lagu_belum_abis = 0
                             PlayerDouble.Close()
                             PlayerDouble.Dispose()
-                            TreeScreen()
+                            ThreeScreen()
 
                             Fidlejalan.Close()
                             Fidlejalan.Dispose()
@@ -615,7 +615,7 @@ Partial Public Class FLoading
                             formDisplay.Show()
 
                             FlashTransparent.Show()
-                            TreeScreen()
+                            ThreeScreen()
                         End If
                         MainPlayer.Close()
                         MainPlayer.Dispose()
@@ -648,7 +648,7 @@ Partial Public Class FLoading
 
                             PlayerDouble.BringToFront()
                             PlayerDouble.KeyPreview = True
-                            TreeScreen()
+                            ThreeScreen()
 
                             FDgv3.Show()
                             Fidlejalan.Close()

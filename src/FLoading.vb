@@ -137,7 +137,7 @@ Partial Public Class FLoading
         End If
     End Sub
 
-    Private Sub TreeScreen()
+    Private Sub ThreeScreen()
         Dim allscreen As Screen() = Screen.AllScreens
         If allscreen.Length = 3 Then
             Me.Left = allscreen(0).WorkingArea.Width / 2 - Me.Width / 2
