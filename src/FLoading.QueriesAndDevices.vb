@@ -129,14 +129,14 @@ Partial Public Class FLoading
     ''' <summary>
     ''' The folder of the song being played: txtPathvalue "\pop\a.wav" gives "\pop\".
     ''' </summary>
-    Friend Sub value1()
+    Friend Sub song_folder()
         txtPathvalue1.Text = Strings.Left(txtPathvalue.Text, InStrRev(txtPathvalue.Text, "\"))
     End Sub
 
     ''' <summary>
     ''' The file name of the song being played: "\pop\a.wav" gives "a.wav".
     ''' </summary>
-    Friend Sub value2()
+    Friend Sub song_file()
         txtPathvalue2.Text = Mid(txtPathvalue.Text, InStrRev(txtPathvalue.Text, "\") + 1)
     End Sub
 

@@ -67,8 +67,8 @@ Public Class PlayerClass2
                         FLoading.blackbox_nyala()
                     End If
 
-                    FLoading.value1()
-                    FLoading.value2()
+                    FLoading.song_folder()
+                    FLoading.song_file()
 
 
                     ' Plays from the movie list are neither counted towards popularity nor logged
@@ -107,8 +107,8 @@ Public Class PlayerClass2
                         FLoading.blackbox_nyala()
                     End If
 
-                    FLoading.value1()
-                    FLoading.value2()
+                    FLoading.song_folder()
+                    FLoading.song_file()
 
 
                     If PlayerDouble.txtPnlSongPlay.Text <> "movielist" Then

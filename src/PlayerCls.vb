@@ -56,8 +56,8 @@ Public Class PlayerCls
                     If FLoading.txtBlackbox.Text = "1" Then
                         FLoading.blackbox_nyala()
                     End If
-                    FLoading.value1()
-                    FLoading.value2()
+                    FLoading.song_folder()
+                    FLoading.song_file()
                     ' Movie tracks play without counting popularity or royalty.
                     If PlayerBody.txtPnlSongPlay.Text <> "movielist" Then
                         ' txtpopular must be numeric. If it is not, CDbl throws into the silent
@@ -93,8 +93,8 @@ Public Class PlayerCls
                     If FLoading.txtBlackbox.Text = "1" Then
                         FLoading.blackbox_nyala()
                     End If
-                    FLoading.value1()
-                    FLoading.value2()
+                    FLoading.song_folder()
+                    FLoading.song_file()
 
                     If PlayerBody.txtPnlSongPlay.Text <> "movielist" Then
                         FLoading.txtpopular.Text = CDbl(FLoading.txtpopular.Text) + 1
