@@ -1,7 +1,7 @@
 Imports ThoughtWorks.QRCode.Codec
 
 Public Class FQCode
-    Private Sub exec()
+    Private Sub MakeQRCode()
         Dim d As Bitmap
         Dim qr As QRCodeEncoder = New QRCodeEncoder()
         qr.QRCodeEncodeMode = ThoughtWorks.QRCode.Codec.QRCodeEncoder.ENCODE_MODE.BYTE
@@ -18,7 +18,7 @@ Public Class FQCode
         PictureBox1.ImageLocation = "QRCode.jpg"
     End Sub
 
-    Private Sub exec3Screen()
+    Private Sub MakeQRCode3Screen()
         Dim d As Bitmap
         Dim qr As QRCodeEncoder = New QRCodeEncoder()
         qr.QRCodeEncodeMode = ThoughtWorks.QRCode.Codec.QRCodeEncoder.ENCODE_MODE.BYTE
@@ -81,7 +81,7 @@ Public Class FQCode
         FLoading.qcard()
         If FLoading.txtQRpass.Text <> 0 Then
             all.Text = Label1.Text + FLoading.txtIdroom.Text + Label2.Text + FLoading.txtcatroom.Text + Label3.Text + FLoading.txt_netserver.Text + Label4.Text + FLoading.txtQRpass.Text + Label5.Text
-            exec()
+            MakeQRCode()
         Else
             Timer2.Start()
         End If
@@ -103,17 +103,17 @@ Public Class FQCode
             FLoading.qcard()
             all.Text = Label1.Text + FLoading.txtIdroom.Text + Label2.Text + FLoading.txtcatroom.Text + Label3.Text + FLoading.txt_netserver.Text + Label4.Text + FLoading.txtQRpass.Text + Label5.Text
             If FLoading.txtScreen.Text < 3 Then
-                exec()
+                MakeQRCode()
             Else
-                exec3Screen()
+                MakeQRCode3Screen()
             End If
             Timer2.Stop()
         Else
             all.Text = Label1.Text + FLoading.txtIdroom.Text + Label2.Text + FLoading.txtcatroom.Text + Label3.Text + FLoading.txt_netserver.Text + Label4.Text + FLoading.txtQRpass.Text + Label5.Text
             If FLoading.txtScreen.Text < 3 Then
-                exec()
+                MakeQRCode()
             Else
-                exec3Screen()
+                MakeQRCode3Screen()
             End If
             Timer2.Stop()
         End If
