@@ -69,7 +69,7 @@ Partial Public Class FMember
         End If
     End Sub
 
-    Private Sub OK()
+    Private Sub login_member()
 
         Call search_member()
         Call song_member()
@@ -148,7 +148,7 @@ Partial Public Class FMember
             Case Keys.Left
             Case Keys.Right
             Case Keys.Enter
-                Call OK()
+                Call login_member()
             Case Keys.Back
             Case Keys.Tab
             Case Keys.LineFeed
@@ -161,7 +161,7 @@ Partial Public Class FMember
         If e.Control And e.KeyCode = Keys.G Then
             Call tutup()
         ElseIf e.Control And e.KeyCode = Keys.K Then
-            Call OK()
+            Call login_member()
         End If
     End Sub
 
@@ -227,7 +227,7 @@ Partial Public Class FMember
                 txt_id.Select(txt_id.Text.Length, 0)
             End If
         ElseIf e.command = "ok" Then
-            Call OK()
+            Call login_member()
         ElseIf e.command = "close" Then
             Call tutup()
         End If
