@@ -3,7 +3,7 @@
 ''' it back to 0.
 ''' </summary>
 Public Class Fidlejalan
-    Dim pnlIdle As String = Application.StartupPath & "\source\image\idle1.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
+    Dim idleImage As String = Application.StartupPath & "\source\image\idle1.png".Replace("\"c, IO.Path.DirectorySeparatorChar)
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
         Get
             Dim params As System.Windows.Forms.CreateParams = MyBase.CreateParams
@@ -53,7 +53,7 @@ Public Class Fidlejalan
             Me.Size = New Size(1280, 720)
             Me.CenterToScreen()
         End If
-        Me.BackgroundImage = System.Drawing.Bitmap.FromFile(Me.pnlIdle)
+        Me.BackgroundImage = System.Drawing.Bitmap.FromFile(Me.idleImage)
         ' Set before SelectBitmap, so the flag is 3 even if the bitmap is rejected for its pixel
         ' format; a failed image load above leaves it unchanged.
         FLoading.lbl_formmuncul.Text = 3

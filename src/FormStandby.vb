@@ -16,7 +16,7 @@ Public Class FormStandby
 
     Private Sub FormStandby_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim dont As String = System.Windows.Forms.Application.StartupPath & "\source\promo\promo.swf"
+        Dim promo As String = System.Windows.Forms.Application.StartupPath & "\source\promo\promo.swf"
 
         ' "4:3" gives 1024x768; any other value gives 1280x720.
         If FLoading.lbl_resolusi.Text = "4:3" Then
@@ -31,7 +31,7 @@ Public Class FormStandby
 
         ' This centres the window again at its new size.
         CenterToScreen()
-        FlashMainStandby.Movie = dont
+        FlashMainStandby.Movie = promo
         FlashMainStandby.AllowFullScreen = True
 
 
