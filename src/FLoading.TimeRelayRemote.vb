@@ -252,15 +252,15 @@ Partial Public Class FLoading
                 command3.Parameters.AddWithValue("@lagu_id", lbl_idlaguplay.Text)
                 ' For an unknown song id, ExecuteScalar returns nothing and Convert.ToString turns
                 ' it into "", so empty path, title and vocal values are used.
-                Dim count As String = Convert.ToString(command.ExecuteScalar())
-                Dim count2 As String = Convert.ToString(command2.ExecuteScalar())
-                Dim count3 As String = Convert.ToString(command3.ExecuteScalar())
+                Dim songPath As String = Convert.ToString(command.ExecuteScalar())
+                Dim songTitle As String = Convert.ToString(command2.ExecuteScalar())
+                Dim songVocal As String = Convert.ToString(command3.ExecuteScalar())
                 ' The path and vocal go into the labels before kirim_lagu is called.
-                txt_kirimlagu.Text = count
-                txt_vocal.Text = count3
+                txt_kirimlagu.Text = songPath
+                txt_vocal.Text = songVocal
                 If txtScreen.Text = 1 Then
                     PlayerBody.kirim_lagu()
-                    PlayerSingle.txtLblNowPlaying.Text = count2
+                    PlayerSingle.txtLblNowPlaying.Text = songTitle
                 Else
                     PlayerDouble.kirim_lagu()
                 End If
