@@ -96,7 +96,6 @@ Public Class FCategori
     Private Sub btn_ok_Click(sender As Object, e As EventArgs) Handles btn_ok.Click
         ' With no current row the error is swallowed and the form stays open.
         Try
-            Dim catid As String = ""
             ' Column 1 is cat_name and column 0 is cat_id, following the SELECT order, so Label1
             ' gets the name and Label2 the id.
             Label1.Text = dgvcategori.Item(1, dgvcategori.CurrentRow.Index).Value

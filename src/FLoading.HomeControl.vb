@@ -450,7 +450,6 @@ Partial Public Class FLoading
     Private Sub tamu()
         Dim Sqle As MySqlCommand
         Dim conn As New MySqlConnection("server=" & txtAddress1.Text & ";User Id=" & lbl_user.Text & ";password=" & lbl_pass.Text & ";database=" & lbl_db2.Text & ";Convert Zero Datetime=True")
-        Dim cstatus As String
         Dim query As String
         ' "status" is only a column alias. ExecuteScalar returns the first column of the first
         ' matching row.
@@ -464,8 +463,7 @@ Partial Public Class FLoading
         Sqle.Parameters.AddWithValue("@room", txtRoom.Text)
         ' With no row or a NULL guest, Convert.ToString yields an empty string, so lbl_tamu ends
         ' up blank instead of failing.
-        cstatus = Convert.ToString(Sqle.ExecuteScalar())
-        lbl_tamu.Text = cstatus
+        lbl_tamu.Text = Convert.ToString(Sqle.ExecuteScalar())
         If conn.State = ConnectionState.Open Then
             conn.Close()
             conn.Dispose()

@@ -200,7 +200,6 @@ Partial Public Class FLoading
 
                 If txtScreen.Text = 1 Then
                     refresh_playlist()
-                    Dim h As Integer = PlayerBody.dgvPlayList.RowCount
                     If PlayerSingle.txtLblNowPlaying.Text = "No Song" Or PlayerSingle.txtLblNowPlaying.Text = "" Then
                         ' A song starts automatically only when nothing is playing and the
                         ' playlist has exactly one entry. That entry is sent and then removed with
