@@ -431,7 +431,7 @@ Public Class PlayerSingle
 
     Private Sub TimerDuration_Tick(sender As Object, e As EventArgs) Handles TimerDuration.Tick
         Try
-            Dim ilgu_das_jem_sagam As Integer
+            Dim rndScore As Integer
             Dim durationint As Integer
             Dim duration As Double
             durationint = wmpKaraoke.currentMedia.duration
@@ -439,7 +439,7 @@ Public Class PlayerSingle
             ' Example: a duration of 183.6 becomes 184; at position 180.2 the remaining time is
             ' Floor(3.8) = 3.
             duration = Math.Floor(durationint - wmpKaraoke.Ctlcontrols.currentPosition)
-            Dim sawum_rdmnumbr As New Random
+            Dim random As New Random
 
             If scorestatus = True And PlayerBody.txtPnlSongPlay.Text <> "movielist" And FLoading.txtRoomCondisi.Text <> "tutup" Then
 
@@ -452,9 +452,9 @@ Public Class PlayerSingle
 
 
                     ' The upper bound of Random.Next is exclusive, so the score is 70 to 98.
-                    ilgu_das_jem_sagam = sawum_rdmnumbr.Next(70, 99)
+                    rndScore = random.Next(70, 99)
 
-                    PlayerBody.txtRndScore.Text = ilgu_das_jem_sagam.ToString
+                    PlayerBody.txtRndScore.Text = rndScore.ToString
                     ' PlayerBody stays hidden until TimerNilai_Tick makes it visible again.
                     PlayerBody.Visible = False
                     ' These are string comparisons. They match numeric order only because every
