@@ -239,15 +239,15 @@ Public Class PlayerSingle
             ' The player's current playState is checked again after the event value. Only Stopped
             ' and Playing switch panels; MediaEnded clears the now-playing text but leaves the
             ' panels as they are.
-            If wmpKaraoke.playState = 8 Then
+            If wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsMediaEnded Then
                 karaokeState = "MediaEnded"
-                CType(Me.txtLblNowPlaying, TextBox).Text = "No Song"
+                Me.txtLblNowPlaying.Text = "No Song"
             End If
-            If wmpKaraoke.playState = 1 Then
+            If wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsStopped Then
                 karaokeState = "Stopped"
-                CType(Me.txtLblNowPlaying, TextBox).Text = "No Song"
+                Me.txtLblNowPlaying.Text = "No Song"
             End If
-            If wmpKaraoke.playState = 2 Then
+            If wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsPaused Then
                 karaokeState = "Paused"
             End If
             If karaokeState = "Stopped" Then
@@ -295,7 +295,7 @@ Public Class PlayerSingle
         Try
             ' Only a stopped (1) or undefined (0) player asks PlayerBody for the next queued song,
             ' every 5000 ms. A playing or paused song is never interrupted.
-            If wmpKaraoke.playState = 1 Or wmpKaraoke.playState = 0 Then
+            If wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsStopped Or wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsUndefined Then
 
                 PlayerBody.Play()
 
