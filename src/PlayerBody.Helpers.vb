@@ -30,7 +30,7 @@ Partial Public Class PlayerBody
     ''' Advances ProgressBar1 one step and wraps, so with Maximum 100 the value goes 99, 100, then
     ''' back to 0 and up to 1.
     ''' </summary>
-    Private Sub DoSomething()
+    Private Sub AdvanceProgressBar()
         With ProgressBar1
             ' Resetting before the increment keeps Value from ever being set above Maximum.
             If .Value >= .Maximum Then .Value = 0

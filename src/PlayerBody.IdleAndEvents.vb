@@ -73,11 +73,11 @@ Partial Public Class PlayerBody
         ' If no idle time can be read, the panels stay as they are for this tick.
         If iIdle IsNot Nothing Then
 
-            ' After more than 8 seconds without input, DoSomething runs before the browser is
+            ' After more than 8 seconds without input, AdvanceProgressBar runs before the browser is
             ' hidden. Any input brings the browser back on the next tick.
             If iIdle.Value.TotalSeconds > 8 Then
 
-                DoSomething()
+                AdvanceProgressBar()
                 HideForm()
             Else
                 ShowForm()

@@ -539,9 +539,9 @@ Partial Public Class PlayerBody
 
     Sub callwaiter()
         Dim compname As String = Environment.MachineName
-        ' This runs outside the Try, so h must already be assigned and hold at least one address.
+        ' This runs outside the Try, so hostEntry must already be assigned and hold at least one address.
         ' Otherwise the exception reaches the caller.
-        ipaddress = h.AddressList.GetValue(0).ToString
+        ipaddress = hostEntry.AddressList.GetValue(0).ToString
         Dim roomname As String = ipaddress
         ' getMacAddress also runs outside the Try, so any failure in it reaches the caller before
         ' anything is written.

@@ -108,7 +108,7 @@ Partial Public Class PlayerBody
     ''' Resolved once, when the form is constructed; a later change of the machine's addresses is
     ''' not seen here.
     ''' </summary>
-    Private h As IPHostEntry = Dns.GetHostByName(Dns.GetHostName())
+    Private hostEntry As IPHostEntry = Dns.GetHostByName(Dns.GetHostName())
 
     Private mc As ManagementClass
     Private mo As ManagementObject
