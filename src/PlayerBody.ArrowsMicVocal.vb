@@ -263,18 +263,18 @@ Partial Public Class PlayerBody
 
     Private Sub play_lagu()
         Dim idtrack As Integer
-        Dim id_direction As String
-        Dim cd_id As Integer
+        Dim channeloffs As String
+        Dim SongID As Integer
 
         Dim judul As String = ""
         Dim tahun As String
-        Dim direction As String
+        Dim channel As String
 
-        Dim comment As String = ""
+        Dim volume As String = ""
         Dim first_song As String
-        Dim track As String = ""
+        Dim songTitle As String = ""
         first_song = ""
-        id_direction = ""
+        channeloffs = ""
 
 
 
@@ -288,15 +288,15 @@ Partial Public Class PlayerBody
                 FLoading.txtpreset_form.Text = "1"
             ElseIf FLoading.txtcat.Text = "1" Then
                 If CheckPause = False Then
-                    ' Column layout of the song grid: 1 track, 2 title, 3 comment, 4 direction, 7
-                    ' year, 8 CD id. An empty grid leaves CurrentCell Nothing, and the exception
+                    ' Column layout of the song grid: 1 title, 2 path, 3 volume, 4 channel, 7
+                    ' popular, 8 song id. An empty grid leaves CurrentCell Nothing, and the exception
                     ' is caught, so Enter does nothing.
-                    track = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(1).Value
+                    songTitle = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(1).Value
                     judul = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(2).Value
-                    comment = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(3).Value
-                    direction = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(4).Value
+                    volume = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(3).Value
+                    channel = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(4).Value
                     tahun = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(7).Value
-                    cd_id = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(8).Value
+                    SongID = dgvSongList.Rows(dgvSongList.CurrentCell.RowIndex).Cells(8).Value
                     ' The first playlist entry is passed along, or "No Song" when the playlist is
                     ' empty.
                     If dgvPlayList.Rows.Count > 0 Then
@@ -306,20 +306,20 @@ Partial Public Class PlayerBody
                     End If
 
 
-                    ' ST maps to track 1, L to 2 and R to 3, and id_direction is always "1". Any
-                    ' other direction leaves idtrack at 0 and id_direction empty when they reach
+                    ' ST maps to track 1, L to 2 and R to 3, and channeloffs is always "1". Any
+                    ' other channel leaves idtrack at 0 and channeloffs empty when they reach
                     ' k_play.
-                    If direction = "ST" Then
+                    If channel = "ST" Then
                         idtrack = 1
-                        id_direction = 1
-                    ElseIf direction = "L" Then
+                        channeloffs = 1
+                    ElseIf channel = "L" Then
                         idtrack = 2
-                        id_direction = 1
-                    ElseIf direction = "R" Then
+                        channeloffs = 1
+                    ElseIf channel = "R" Then
                         idtrack = 3
-                        id_direction = 1
+                        channeloffs = 1
                     End If
-                    k_player.k_play(judul, track, first_song, comment, idtrack, id_direction, tahun, cd_id)
+                    k_player.k_play(judul, songTitle, first_song, volume, idtrack, channeloffs, tahun, SongID)
                     CheckPlay = True
                     txtCheckPlaystate.Text = "True"
                     CheckPause = False

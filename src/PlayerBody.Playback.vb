@@ -33,18 +33,18 @@ Partial Public Class PlayerBody
                 ' not change the field read by other methods.
                 Dim lcChannelOff As Integer
                 Dim SongID As Integer
-                Dim KID As Integer
+                Dim playlistId As Integer
                 Dim ext As String
                 ext = ""
                 Dim tipe As String
                 tipe = ""
                 Dim NextSongs As String
                 NextSongs = ""
-                Dim strsQuery As String
-                strsQuery = ""
+                Dim songTitle As String
+                songTitle = ""
                 Dim path As String
                 path = ""
-                Dim folder As String
+                Dim popularity As String
                 Dim channeloffs As String
                 channeloffs = ""
 
@@ -52,17 +52,17 @@ Partial Public Class PlayerBody
                     ' In "playlist" mode the file reference sits in column 1; in every other mode
                     ' it is in column 0.
                     If txtPnlSongPlay.Text = "playlist" Then
-                        strsQuery = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(1).Value
+                        songTitle = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(1).Value
                     Else
-                        strsQuery = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(0).Value
+                        songTitle = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(0).Value
                     End If
 
                     judul = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(2).Value
                     penyanyi = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(3).Value
                     vocalstate = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(4).Value
-                    folder = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(7).Value
+                    popularity = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(7).Value
                     SongID = CInt(dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(8).Value)
-                    KID = CInt(dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(9).Value)
+                    playlistId = CInt(dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(9).Value)
                     ' Vocal codes map as ST=1, L=2, R=3. Any other code leaves vocalstate as read
                     ' from the grid, and CInt below then fails on non-numeric text.
                     If vocalstate = "ST" Then
@@ -78,7 +78,7 @@ Partial Public Class PlayerBody
 
                     ' The playlist id is handed to FLoading before del_playlist, which acts on
                     ' whatever playlist_id holds at that moment.
-                    FLoading.playlist_id.Text = KID
+                    FLoading.playlist_id.Text = playlistId
                     If dgvPlayList.Rows.Count > 0 Then
                         NextSongs = dgvPlayList.Rows(0).Cells(1).Value
                     Else
@@ -86,7 +86,7 @@ Partial Public Class PlayerBody
                     End If
                     channeloffs = 1
                     lcChannelOff = CInt(vocalstate)
-                    k_player.k_play(judul, strsQuery, NextSongs, penyanyi, vocalstate, channeloffs, folder, SongID)
+                    k_player.k_play(judul, songTitle, NextSongs, penyanyi, vocalstate, channeloffs, popularity, SongID)
                     CheckPlay = True
                     txtCheckPlaystate.Text = "True"
                     CheckPause = False
@@ -221,15 +221,15 @@ Partial Public Class PlayerBody
     Private Sub play_lagu3()
         Dim vocalstate As Integer
         Dim SongID As Integer
-        Dim strsQuery As String
-        strsQuery = ""
+        Dim moviePath As String
+        moviePath = ""
         Dim NextSongs As String
         NextSongs = ""
-        Dim linkPath As String
-        linkPath = ""
+        Dim movieArtist As String
+        movieArtist = ""
         Dim penyanyi As String
         penyanyi = ""
-        Dim selTipe As String
+        Dim popularity As String
         Dim judul As String
         Try
             If FLoading.txtpreset_form.Text = "2" Then
@@ -241,12 +241,12 @@ Partial Public Class PlayerBody
             ElseIf FLoading.txtcat.Text = "1" Then
 
                 If Not CheckPause Then
-                    linkPath = dgvMovieList.Rows(dgvMovieList.CurrentCell.RowIndex).Cells(1).Value
-                    strsQuery = dgvMovieList.Rows(dgvMovieList.CurrentCell.RowIndex).Cells(2).Value
+                    movieArtist = dgvMovieList.Rows(dgvMovieList.CurrentCell.RowIndex).Cells(1).Value
+                    moviePath = dgvMovieList.Rows(dgvMovieList.CurrentCell.RowIndex).Cells(2).Value
                     penyanyi = dgvMovieList.Rows(dgvMovieList.CurrentCell.RowIndex).Cells(3).Value
 
-                    selTipe = ""
-                    k_player.k_play(strsQuery, linkPath, NextSongs, penyanyi, vocalstate, lcChannelOff, selTipe, SongID)
+                    popularity = ""
+                    k_player.k_play(moviePath, movieArtist, NextSongs, penyanyi, vocalstate, lcChannelOff, popularity, SongID)
                     CheckPlay = True
                     txtCheckPlaystate.Text = "True"
                     CheckPause = False
@@ -294,27 +294,27 @@ Partial Public Class PlayerBody
                 vocalstate = ""
                 Dim channeloffs As Integer
                 Dim SongID As Integer
-                Dim strsQuery As String
-                strsQuery = ""
-                Dim selext As String
-                selext = ""
-                Dim selTipe As String
+                Dim songTitle As String
+                songTitle = ""
+                Dim volume As String
+                volume = ""
+                Dim popularity As String
                 Dim NextSongs As String
                 NextSongs = ""
                 Dim penyanyi As String
                 penyanyi = ""
-                Dim KID As Integer
+                Dim playlistId As Integer
                 Dim judul As String
                 If Not CheckPlay Or PlayerSingle.wmpKaraoke.playState = WMPPlayState.wmppsStopped Then
-                    strsQuery = dgvPlayList.Rows(0).Cells(1).Value
+                    songTitle = dgvPlayList.Rows(0).Cells(1).Value
                     penyanyi = dgvPlayList.Rows(0).Cells(2).Value
-                    selext = dgvPlayList.Rows(0).Cells(3).Value
+                    volume = dgvPlayList.Rows(0).Cells(3).Value
                     vocalstate = dgvPlayList.Rows(0).Cells(4).Value
-                    selTipe = dgvPlayList.Rows(0).Cells(7).Value
+                    popularity = dgvPlayList.Rows(0).Cells(7).Value
                     SongID = CInt(dgvPlayList.Rows(0).Cells(8).Value)
-                    KID = CInt(dgvPlayList.Rows(0).Cells(9).Value)
+                    playlistId = CInt(dgvPlayList.Rows(0).Cells(9).Value)
                     channeloffs = 1
-                    FLoading.playlist_id.Text = KID
+                    FLoading.playlist_id.Text = playlistId
                     ' The row is deleted before the next-song label is read. Row 0 below therefore
                     ' shows whatever the grid holds after this call returns.
                     FLoading.del_playlist()
@@ -338,8 +338,8 @@ Partial Public Class PlayerBody
                     PlayerSingle.trbPitchDisplay.Value = 0
                     PlayerSingle.txtPitchDisplay.Text = "1.0"
                     ' Set before k_play, which shows "No Song" when neither share has the file.
-                    lblNowPlaying.Text = strsQuery
-                    k_player.k_play(penyanyi, strsQuery, NextSongs, selext, vocalstate, channeloffs, selTipe, SongID)
+                    lblNowPlaying.Text = songTitle
+                    k_player.k_play(penyanyi, songTitle, NextSongs, volume, vocalstate, channeloffs, popularity, SongID)
                     ' The grid is reloaded after k_play so the queue shown matches the stored
                     ' playlist.
                     FLoading.refresh_playlist()
