@@ -179,56 +179,56 @@ Public Class PlayerSingle
         Try
             ' These are the Windows Media Player play-state codes 0 to 12.
             Select Case e.newState
-                Case 0
+                Case WMPLib.WMPPlayState.wmppsUndefined
                     Me.currentStateLabel.Text = "Undefined"
                     karaokeState = "Undefined"
                     PlayerBody.txtPlayerState.Text = "Undefined"
-                Case 1
+                Case WMPLib.WMPPlayState.wmppsStopped
                     Me.currentStateLabel.Text = "Stopped"
                     karaokeState = "Stopped"
                     PlayerBody.txtPlayerState.Text = "Stopped"
 
-                Case 2
+                Case WMPLib.WMPPlayState.wmppsPaused
                     Me.currentStateLabel.Text = "Paused"
                     karaokeState = "Paused"
                     PlayerBody.txtPlayerState.Text = "Paused"
-                Case 3
+                Case WMPLib.WMPPlayState.wmppsPlaying
                     Me.currentStateLabel.Text = "Playing"
                     karaokeState = "Playing"
                     PlayerBody.txtPlayerState.Text = "Playing"
-                Case 4
+                Case WMPLib.WMPPlayState.wmppsScanForward
                     Me.currentStateLabel.Text = "ScanForward"
                     karaokeState = "ScanForward"
                     PlayerBody.txtPlayerState.Text = "ScanForward"
-                Case 5
+                Case WMPLib.WMPPlayState.wmppsScanReverse
                     Me.currentStateLabel.Text = "ScanReverse"
                     karaokeState = "ScanReverse"
                     PlayerBody.txtPlayerState.Text = "ScanReverse"
-                Case 6
+                Case WMPLib.WMPPlayState.wmppsBuffering
                     Me.currentStateLabel.Text = "Buffering"
                     karaokeState = "Buffering"
                     PlayerBody.txtPlayerState.Text = "Buffering"
-                Case 7
+                Case WMPLib.WMPPlayState.wmppsWaiting
                     Me.currentStateLabel.Text = "Waiting"
                     karaokeState = "Waiting"
                     PlayerBody.txtPlayerState.Text = "Waiting"
-                Case 8
+                Case WMPLib.WMPPlayState.wmppsMediaEnded
                     Me.currentStateLabel.Text = "MediaEnded"
                     karaokeState = "MediaEnded"
                     PlayerBody.txtPlayerState.Text = "MediaEnded"
-                Case 9
+                Case WMPLib.WMPPlayState.wmppsTransitioning
                     Me.currentStateLabel.Text = "Transitioning"
                     karaokeState = "Transitioning"
                     PlayerBody.txtPlayerState.Text = "Transitioning"
-                Case 10
+                Case WMPLib.WMPPlayState.wmppsReady
                     Me.currentStateLabel.Text = "Ready"
                     karaokeState = "Ready"
                     PlayerBody.txtPlayerState.Text = "Ready"
-                Case 11
+                Case WMPLib.WMPPlayState.wmppsReconnecting
                     Me.currentStateLabel.Text = "Reconnecting"
                     karaokeState = "Reconnecting"
                     PlayerBody.txtPlayerState.Text = "Reconnecting"
-                Case 12
+                Case WMPLib.WMPPlayState.wmppsLast
                     Me.currentStateLabel.Text = "Last"
                     karaokeState = "Last"
                     PlayerBody.txtPlayerState.Text = "Last"
@@ -239,15 +239,15 @@ Public Class PlayerSingle
             ' The player's current playState is checked again after the event value. Only Stopped
             ' and Playing switch panels; MediaEnded clears the now-playing text but leaves the
             ' panels as they are.
-            If wmpKaraoke.playState = 8 Then
+            If wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsMediaEnded Then
                 karaokeState = "MediaEnded"
-                CType(Me.txtLblNowPlaying, TextBox).Text = "No Song"
+                Me.txtLblNowPlaying.Text = "No Song"
             End If
-            If wmpKaraoke.playState = 1 Then
+            If wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsStopped Then
                 karaokeState = "Stopped"
-                CType(Me.txtLblNowPlaying, TextBox).Text = "No Song"
+                Me.txtLblNowPlaying.Text = "No Song"
             End If
-            If wmpKaraoke.playState = 2 Then
+            If wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsPaused Then
                 karaokeState = "Paused"
             End If
             If karaokeState = "Stopped" Then
@@ -295,7 +295,7 @@ Public Class PlayerSingle
         Try
             ' Only a stopped (1) or undefined (0) player asks PlayerBody for the next queued song,
             ' every 5000 ms. A playing or paused song is never interrupted.
-            If wmpKaraoke.playState = 1 Or wmpKaraoke.playState = 0 Then
+            If wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsStopped Or wmpKaraoke.playState = WMPLib.WMPPlayState.wmppsUndefined Then
 
                 PlayerBody.Play()
 
@@ -431,7 +431,7 @@ Public Class PlayerSingle
 
     Private Sub TimerDuration_Tick(sender As Object, e As EventArgs) Handles TimerDuration.Tick
         Try
-            Dim ilgu_das_jem_sagam As Integer
+            Dim rndScore As Integer
             Dim durationint As Integer
             Dim duration As Double
             durationint = wmpKaraoke.currentMedia.duration
@@ -439,7 +439,7 @@ Public Class PlayerSingle
             ' Example: a duration of 183.6 becomes 184; at position 180.2 the remaining time is
             ' Floor(3.8) = 3.
             duration = Math.Floor(durationint - wmpKaraoke.Ctlcontrols.currentPosition)
-            Dim sawum_rdmnumbr As New Random
+            Dim random As New Random
 
             If scorestatus = True And PlayerBody.txtPnlSongPlay.Text <> "movielist" And FLoading.txtRoomCondisi.Text <> "tutup" Then
 
@@ -452,9 +452,9 @@ Public Class PlayerSingle
 
 
                     ' The upper bound of Random.Next is exclusive, so the score is 70 to 98.
-                    ilgu_das_jem_sagam = sawum_rdmnumbr.Next(70, 99)
+                    rndScore = random.Next(70, 99)
 
-                    PlayerBody.txtRndScore.Text = ilgu_das_jem_sagam.ToString
+                    PlayerBody.txtRndScore.Text = rndScore.ToString
                     ' PlayerBody stays hidden until TimerNilai_Tick makes it visible again.
                     PlayerBody.Visible = False
                     ' These are string comparisons. They match numeric order only because every
