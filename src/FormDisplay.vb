@@ -96,7 +96,7 @@ Public Class formDisplay
 					Case System.Net.NetworkInformation.NetworkInterfaceType.Loopback, System.Net.NetworkInformation.NetworkInterfaceType.Ppp, System.Net.NetworkInformation.NetworkInterfaceType.Tunnel
 					Case Else
 						If Not nic.GetPhysicalAddress().ToString() = String.Empty And Not nic.GetPhysicalAddress().ToString() = "00000000000000E0" Then
-							AddressMac = CType(nic.GetPhysicalAddress().ToString(), String)
+							AddressMac = nic.GetPhysicalAddress().ToString()
 							Exit For
 						End If
 				End Select
