@@ -174,7 +174,6 @@ Public Class formVideoPlayer
     ''' swapped.
     ''' </summary>
     Private Sub AxWMPvideo_MediaChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaChangeEvent) Handles AxWMPvideo.MediaChange
-        Dim language As String
         Dim VocalStateCtrl As String
         VocalStateCtrl = Strings.Right(FLoading.txtPathLagu1.Text, 3)
 
@@ -218,8 +217,7 @@ Public Class formVideoPlayer
                 End If
                 ' A txt_vocal value overrides the vocal choice above. It is cleared afterwards, so
                 ' it applies to one media change only.
-                language = FLoading.txt_vocal.Text
-                Select Case language
+                Select Case FLoading.txt_vocal.Text
                     Case "ST"
                         AxWMPvideo.Ctlcontrols.currentAudioLanguageIndex = 1
                     Case "L"
