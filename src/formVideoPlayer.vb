@@ -174,7 +174,6 @@ Public Class formVideoPlayer
     ''' swapped.
     ''' </summary>
     Private Sub AxWMPvideo_MediaChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaChangeEvent) Handles AxWMPvideo.MediaChange
-        Dim language As String
         Dim VocalStateCtrl As String
         VocalStateCtrl = Strings.Right(FLoading.txtPathLagu1.Text, 3)
 
@@ -218,8 +217,7 @@ Public Class formVideoPlayer
                 End If
                 ' A txt_vocal value overrides the vocal choice above. It is cleared afterwards, so
                 ' it applies to one media change only.
-                language = FLoading.txt_vocal.Text
-                Select Case language
+                Select Case FLoading.txt_vocal.Text
                     Case "ST"
                         AxWMPvideo.Ctlcontrols.currentAudioLanguageIndex = 1
                     Case "L"
@@ -272,55 +270,55 @@ Public Class formVideoPlayer
         AxWMPvideo.Height += 2
         Try
             Select Case e.newState
-                Case 0
+                Case WMPPlayState.wmppsUndefined
                     Me.currentStateLabel2.Text = "Undefined"
                     karaokeState = "Undefined"
                     PlayerDouble.txtPlayerState2.Text = "Undefined"
-                Case 1
+                Case WMPPlayState.wmppsStopped
                     Me.currentStateLabel2.Text = "Stopped"
                     karaokeState = "Stopped"
                     PlayerDouble.txtPlayerState2.Text = "Stopped"
-                Case 2
+                Case WMPPlayState.wmppsPaused
                     Me.currentStateLabel2.Text = "Paused"
                     karaokeState = "Paused"
                     PlayerDouble.txtPlayerState2.Text = "Paused"
-                Case 3
+                Case WMPPlayState.wmppsPlaying
                     Me.currentStateLabel2.Text = "Playing"
                     karaokeState = "Playing"
                     PlayerDouble.txtPlayerState2.Text = "Playing"
-                Case 4
+                Case WMPPlayState.wmppsScanForward
                     Me.currentStateLabel2.Text = "ScanForward"
                     karaokeState = "ScanForward"
                     PlayerDouble.txtPlayerState2.Text = "ScanForward"
-                Case 5
+                Case WMPPlayState.wmppsScanReverse
                     Me.currentStateLabel2.Text = "ScanReverse"
                     karaokeState = "ScanReverse"
                     PlayerDouble.txtPlayerState2.Text = "ScanReverse"
-                Case 6
+                Case WMPPlayState.wmppsBuffering
                     Me.currentStateLabel2.Text = "Buffering"
                     karaokeState = "Buffering"
                     PlayerDouble.txtPlayerState2.Text = "Buffering"
-                Case 7
+                Case WMPPlayState.wmppsWaiting
                     Me.currentStateLabel2.Text = "Waiting"
                     karaokeState = "Waiting"
                     PlayerDouble.txtPlayerState2.Text = "Waiting"
-                Case 8
+                Case WMPPlayState.wmppsMediaEnded
                     Me.currentStateLabel2.Text = "MediaEnded"
                     karaokeState = "MediaEnded"
                     PlayerDouble.txtPlayerState2.Text = "MediaEnded"
-                Case 9
+                Case WMPPlayState.wmppsTransitioning
                     Me.currentStateLabel2.Text = "Transitioning"
                     karaokeState = "Transitioning"
                     PlayerDouble.txtPlayerState2.Text = "Transitioning"
-                Case 10
+                Case WMPPlayState.wmppsReady
                     Me.currentStateLabel2.Text = "Ready"
                     karaokeState = "Ready"
                     PlayerDouble.txtPlayerState2.Text = "Ready"
-                Case 11
+                Case WMPPlayState.wmppsReconnecting
                     Me.currentStateLabel2.Text = "Reconnecting"
                     karaokeState = "Reconnecting"
                     PlayerDouble.txtPlayerState2.Text = "Reconnecting"
-                Case 12
+                Case WMPPlayState.wmppsLast
                     Me.currentStateLabel2.Text = "Last"
                     karaokeState = "Last"
                     PlayerDouble.txtPlayerState2.Text = "Last"
