@@ -37,7 +37,7 @@ Partial Public Class PlayerDouble
             FCall.Left = screens(0).Bounds.Width + screens(1).WorkingArea.Width / 2 - FCall.Width / 2
         End If
         Dim hostname As String = Environment.MachineName
-        ipaddress = h.AddressList.GetValue(0).ToString()
+        ipaddress = hostEntry.AddressList.GetValue(0).ToString()
         Dim strips As String = ipaddress
         Dim macAddress As String = getMacAddress()
         Dim cnbilling As DbConnection
@@ -79,7 +79,7 @@ Partial Public Class PlayerDouble
             FTeknisi.Left = screens(0).Bounds.Width + screens(1).WorkingArea.Width / 2 - FTeknisi.Width / 2
         End If
         Dim hostname As String = Environment.MachineName
-        ipaddress = h.AddressList.GetValue(0).ToString()
+        ipaddress = hostEntry.AddressList.GetValue(0).ToString()
         Dim strips As String = ipaddress
         Dim macAddress As String = getMacAddress()
         Dim cnbilling As DbConnection

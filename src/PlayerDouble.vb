@@ -63,7 +63,7 @@ Partial Public Class PlayerDouble
     ''' Resolved once when the form is constructed, so a DNS failure here throws before
     ''' InitializeComponent runs and the form never opens.
     ''' </summary>
-    Dim h As System.Net.IPHostEntry = Dns.GetHostByName(Dns.GetHostName)
+    Dim hostEntry As System.Net.IPHostEntry = Dns.GetHostByName(Dns.GetHostName)
     Dim mc As ManagementClass
     Dim mo As Management.ManagementObject
     Dim mutenya As Integer
