@@ -42,8 +42,8 @@ Partial Public Class PlayerDouble
         Dim macAddress As String = getMacAddress()
         Dim cnbilling As DbConnection
         Dim mySqlBilling As MySqlDataAdapter
-        Dim cmdstring As MySqlCommand
-        Dim CommnadLogin As String
+        Dim command As MySqlCommand
+        Dim sqlInsert As String
         Try
             Dim room As String = hostname
             Dim status = 0
@@ -51,15 +51,15 @@ Partial Public Class PlayerDouble
             If cnbilling.State = ConnectionState.Closed Then
                 cnbilling.Open()
             End If
-            cmdstring = New MySqlCommand
+            command = New MySqlCommand
             mySqlBilling = New MySqlDataAdapter
-            cmdstring.Connection = cnbilling
-            mySqlBilling.SelectCommand = cmdstring
+            command.Connection = cnbilling
+            mySqlBilling.SelectCommand = command
             ' The room is identified by the machine name, and new calls start with status 0.
-            CommnadLogin = "INSERT INTO t_call_waiter (room_name,status) values (@room," & status & ")"
-            cmdstring.CommandText = CommnadLogin
-            cmdstring.Parameters.AddWithValue("@room", room)
-            cmdstring.ExecuteNonQuery()
+            sqlInsert = "INSERT INTO t_call_waiter (room_name,status) values (@room," & status & ")"
+            command.CommandText = sqlInsert
+            command.Parameters.AddWithValue("@room", room)
+            command.ExecuteNonQuery()
             If cnbilling.State = ConnectionState.Open Then
                 cnbilling.Close()
             End If
@@ -84,8 +84,8 @@ Partial Public Class PlayerDouble
         Dim macAddress As String = getMacAddress()
         Dim cnbilling As DbConnection
         Dim mySqlBilling As MySqlDataAdapter
-        Dim cmdstring As MySqlCommand
-        Dim CommnadLogin As String
+        Dim command As MySqlCommand
+        Dim sqlInsert As String
         Try
             Dim room As String = hostname
             Dim status = 0
@@ -93,16 +93,16 @@ Partial Public Class PlayerDouble
             If cnbilling.State = ConnectionState.Closed Then
                 cnbilling.Open()
             End If
-            cmdstring = New MySqlCommand
+            command = New MySqlCommand
             mySqlBilling = New MySqlDataAdapter
-            cmdstring.Connection = cnbilling
-            mySqlBilling.SelectCommand = cmdstring
+            command.Connection = cnbilling
+            mySqlBilling.SelectCommand = command
             ' Same insert as callwaiter, but panggilan is set to '2' so the row marks a technician
             ' call; callwaiter leaves panggilan to the column default.
-            CommnadLogin = "INSERT INTO t_call_waiter (room_name,status,panggilan) values (@room,'0' , '2' )"
-            cmdstring.CommandText = CommnadLogin
-            cmdstring.Parameters.AddWithValue("@room", room)
-            cmdstring.ExecuteNonQuery()
+            sqlInsert = "INSERT INTO t_call_waiter (room_name,status,panggilan) values (@room,'0' , '2' )"
+            command.CommandText = sqlInsert
+            command.Parameters.AddWithValue("@room", room)
+            command.ExecuteNonQuery()
             If cnbilling.State = ConnectionState.Open Then
                 cnbilling.Close()
             End If
@@ -143,13 +143,13 @@ Partial Public Class PlayerDouble
                 ' FKey is raised above this form so the pop-up is not hidden behind the player.
                 FKey.TopMost = True
                 TopMost = False
-                Dim volume As String
-                volume = FLoading.txtkey.Text
+                Dim pitch As String
+                pitch = FLoading.txtkey.Text
                 ' The key is kept as text in FLoading.txtkey. Option Strict Off turns it into a
                 ' Double for the subtraction, so "1" becomes 0.9.
-                volume = Val(volume - 0.1)
+                pitch = Val(pitch - 0.1)
 
-                FLoading.txtkey.Text = volume
+                FLoading.txtkey.Text = pitch
 
                 ' The text is compared as a number. Each 0.1 of pitch is one key step: 0.5 shows
                 ' -5, 1 shows 0 and 1.5 shows 5. Values outside that range are clamped back to the
@@ -198,14 +198,14 @@ Partial Public Class PlayerDouble
                 FKey.Show()
                 FKey.TopMost = True
                 TopMost = False
-                Dim volume As String
-                volume = FLoading.txtkey.Text
+                Dim pitch As String
+                pitch = FLoading.txtkey.Text
 
                 ' The same text-to-Double conversion happens as in key_down, so "1" becomes 1.1
                 ' here.
-                volume = Val(volume + 0.1)
+                pitch = Val(pitch + 0.1)
 
-                FLoading.txtkey.Text = volume
+                FLoading.txtkey.Text = pitch
 
 
                 If FLoading.txtkey.Text <= 0.5 Then
@@ -277,8 +277,8 @@ Partial Public Class PlayerDouble
                 FTempo.Show()
                 FTempo.BringToFront()
                 TopMost = False
-                Dim volume As String
-                volume = FLoading.txttempo.Text
+                Dim tempo As String
+                tempo = FLoading.txttempo.Text
                 ' The tempo steps are uneven. Below 1 each step is 0.05, so 0.95 + 0.05 gives 1,
                 ' shown as "0". From 1 up each step is 0.2, so 1 gives 1.2, shown as "1".
                 If Val(FLoading.txttempo.Text) < 1 Then
@@ -319,7 +319,7 @@ Partial Public Class PlayerDouble
                 End If
                 formVideoPlayer.acc.API.Tempo = FLoading.txttempo.Text
 
-                volume = FLoading.txttempo.Text
+                tempo = FLoading.txttempo.Text
 
                 AxShockwaveFlash1.SetVariable("txt_tempo.text", FTempo.txt_tempo.Text)
                 FTempo.Left = screens(0).Bounds.Width + screens(1).WorkingArea.Width / 2 - FTempo.Width / 2
