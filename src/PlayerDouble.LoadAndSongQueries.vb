@@ -168,13 +168,13 @@ Partial Public Class PlayerDouble
             Dim thisConnection As MySqlConnection = New MySqlConnection("server=" + txthostaddress.Text + ";User Id=" + FLoading.lbl_user.Text & ";password=" & FLoading.lbl_pass.Text & ";database=" & FLoading.lbl_db1.Text + "")
             thisConnection.Open()
 
-            Dim thisDataSet As New DataTable
+            Dim thisDataTable As New DataTable
             If lcCatName = "1" Then
                 ' With no ORDER BY, the order of rows across pages is left to the server.
                 Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where " + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search limit @page ,9  ", thisConnection)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-                thisAdapter.Fill(thisDataSet)
+                thisAdapter.Fill(thisDataTable)
             ElseIf lcCatName <> "1" Then
                 ' The parentheses make the category test apply to both LIKE branches. Without them
                 ' AND binds tighter than OR, and matches on the second column would skip the
@@ -183,11 +183,11 @@ Partial Public Class PlayerDouble
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@category", lcCatName)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-                thisAdapter.Fill(thisDataSet)
+                thisAdapter.Fill(thisDataTable)
             End If
 
             ' Each call binds a new table, replacing the previous page.
-            dgvSongList.DataSource = thisDataSet
+            dgvSongList.DataSource = thisDataTable
 
             dgvSongList.Refresh()
 
@@ -253,22 +253,22 @@ Partial Public Class PlayerDouble
             Dim thisConnection As MySqlConnection = New MySqlConnection("server=" + txthostaddress.Text + ";User Id=" + FLoading.lbl_user.Text & ";password=" & FLoading.lbl_pass.Text & ";database=" & FLoading.lbl_db1.Text + "")
             thisConnection.Open()
 
-            Dim thisDataSet As New DataTable
+            Dim thisDataTable As New DataTable
             If lcCatName = "1" Then
                 ' Only songs whose hits value equals '1' are listed.
                 Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where (" + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search) and hits = '1' limit @page ,9 ", thisConnection)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-                thisAdapter.Fill(thisDataSet)
+                thisAdapter.Fill(thisDataTable)
             ElseIf lcCatName <> "1" Then
                 Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where (" + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search) AND category = @category And hits = '1' limit @page ,9 ", thisConnection)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@category", lcCatName)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-                thisAdapter.Fill(thisDataSet)
+                thisAdapter.Fill(thisDataTable)
             End If
 
-            dgvSongList.DataSource = thisDataSet
+            dgvSongList.DataSource = thisDataTable
             dgvSongList.Refresh()
 
             thisConnection.Close()
@@ -327,23 +327,23 @@ Partial Public Class PlayerDouble
             Dim thisConnection As MySqlConnection = New MySqlConnection("server=" + txthostaddress.Text + ";User Id=" + FLoading.lbl_user.Text & ";password=" & FLoading.lbl_pass.Text & ";database=" & FLoading.lbl_db1.Text + "")
             thisConnection.Open()
 
-            Dim thisDataSet As New DataTable
+            Dim thisDataTable As New DataTable
             If lcCatName = "1" Then
                 ' Highest popular value first. Ties have no defined order, so tied songs can shift
                 ' between pages.
                 Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where (" + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search) ORDER BY popular DESC limit @page ,9 ", thisConnection)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-                thisAdapter.Fill(thisDataSet)
+                thisAdapter.Fill(thisDataTable)
             ElseIf lcCatName <> "1" Then
                 Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where (" + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search) AND category = @category ORDER BY popular DESC limit @page ,9 ", thisConnection)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@category", lcCatName)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-                thisAdapter.Fill(thisDataSet)
+                thisAdapter.Fill(thisDataTable)
             End If
 
-            dgvSongList.DataSource = thisDataSet
+            dgvSongList.DataSource = thisDataTable
 
             dgvSongList.Refresh()
 
@@ -401,22 +401,22 @@ Partial Public Class PlayerDouble
             Dim thisConnection As MySqlConnection = New MySqlConnection("server=" + txthostaddress.Text + ";User Id=" + FLoading.lbl_user.Text & ";password=" & FLoading.lbl_pass.Text & ";database=" & FLoading.lbl_db1.Text + "")
             thisConnection.Open()
 
-            Dim thisDataSet As New DataTable
+            Dim thisDataTable As New DataTable
             If lcCatName = "1" Then
                 ' Highest lagu_id first.
                 Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where (" + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search) order by lagu_id desc limit @page ,9  ", thisConnection)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-                thisAdapter.Fill(thisDataSet)
+                thisAdapter.Fill(thisDataTable)
             ElseIf lcCatName <> "1" Then
                 Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where (" + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search)  AND category = @category order by lagu_id desc limit @page ,9  ", thisConnection)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@category", lcCatName)
                 thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-                thisAdapter.Fill(thisDataSet)
+                thisAdapter.Fill(thisDataTable)
             End If
 
-            dgvSongList.DataSource = thisDataSet
+            dgvSongList.DataSource = thisDataTable
 
             dgvSongList.Refresh()
 
@@ -479,23 +479,23 @@ Partial Public Class PlayerDouble
         Dim thisConnection As MySqlConnection = New MySqlConnection("server=" + txthostaddress.Text + ";User Id=" + FLoading.lbl_user.Text & ";password=" & FLoading.lbl_pass.Text & ";database=" & FLoading.lbl_db1.Text + "")
         thisConnection.Open()
 
-        Dim thisDataSet As New DataTable
+        Dim thisDataTable As New DataTable
         If lcCatName = "1" Then
             ' Sorting by singer then title gives pages a fixed order to walk through. In this
             ' branch ORDER BY applies to the whole OR.
             Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where " + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search  order by singer1 ASC, title1 ASC limit @page ,9  ", thisConnection)
             thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
             thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-            thisAdapter.Fill(thisDataSet)
+            thisAdapter.Fill(thisDataTable)
         ElseIf lcCatName <> "1" Then
             Dim thisAdapter As New MySqlDataAdapter("SELECT singer1, title1, path, vol, vocal, category, hits, popular, lagu_id FROM t_lagu where (" + lcTextBy1 + " Like @search or " + lcTextBy2 + " Like @search) AND category = @category order by singer1 ASC, title1 ASC limit @page ,9  ", thisConnection)
             thisAdapter.SelectCommand.Parameters.AddWithValue("@search", lcTextSearch & "%")
             thisAdapter.SelectCommand.Parameters.AddWithValue("@category", lcCatName)
             thisAdapter.SelectCommand.Parameters.AddWithValue("@page", CInt(lbl_page.Text))
-            thisAdapter.Fill(thisDataSet)
+            thisAdapter.Fill(thisDataTable)
         End If
 
-        dgvSongList.DataSource = thisDataSet
+        dgvSongList.DataSource = thisDataTable
         dgvSongList.Refresh()
 
         thisConnection.Close()
