@@ -220,20 +220,20 @@ Partial Public Class PlayerDouble
 
     Private Sub play_lagu()
         Dim channel As Integer
-        Dim play As String
+        Dim popularity As String
         Dim songid As Integer
         Dim formatsong As String
         Dim lcformatAdvSound As String = ""
 
-        Dim artist As String
-        Dim title As String
-        Dim nextsongartist As String
-        Dim id As String
-        Dim id_artis As String
+        Dim volume As String
+        Dim songPath As String
+        Dim nextSongPath As String
+        Dim songTitle As String
+        Dim nextSongTitle As String
 
-        id = ""
-        id_artis = ""
-        nextsongartist = ""
+        songTitle = ""
+        nextSongTitle = ""
+        nextSongPath = ""
 
         Try
 
@@ -248,11 +248,11 @@ Partial Public Class PlayerDouble
 
                 If CheckPause = False Then
 
-                    id = dgvSongList.SelectedCells(1).Value
-                    title = dgvSongList.SelectedCells(2).Value
-                    artist = dgvSongList.SelectedCells(3).Value
+                    songTitle = dgvSongList.SelectedCells(1).Value
+                    songPath = dgvSongList.SelectedCells(2).Value
+                    volume = dgvSongList.SelectedCells(3).Value
                     formatsong = dgvSongList.SelectedCells(4).Value
-                    play = dgvSongList.SelectedCells(7).Value
+                    popularity = dgvSongList.SelectedCells(7).Value
                     songid = dgvSongList.SelectedCells(8).Value
 
                     ' Only ST, L and R map to channels 1 to 3. Any other format leaves channel at
@@ -268,9 +268,9 @@ Partial Public Class PlayerDouble
                         lcformatAdvSound = 1
                     End If
 
-                    ' nextsongartist is still empty here. It is filled from the playlist only
+                    ' nextSongPath is still empty here. It is filled from the playlist only
                     ' after k_play2 returns.
-                    k_player2.k_play2(title, id, id_artis, nextsongartist, artist, channel, lcformatAdvSound, play, songid)
+                    k_player2.k_play2(songPath, songTitle, nextSongTitle, nextSongPath, volume, channel, lcformatAdvSound, popularity, songid)
 
                     CheckPlay = True
                     txtCheckPlaystate2.Text = "True"
@@ -278,9 +278,9 @@ Partial Public Class PlayerDouble
 
                     If FDgv3.dgvPlayList.Rows.Count > 0 Then
                         formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
-                        nextsongartist = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
+                        nextSongPath = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
                     Else
-                        formVideoPlayer.txtLblNowPlaying2.Text = id.ToString
+                        formVideoPlayer.txtLblNowPlaying2.Text = songTitle.ToString
                         formVideoPlayer.txtLblNextSongs2.Text = "No Song"
                     End If
 
@@ -322,9 +322,9 @@ Partial Public Class PlayerDouble
     End Sub
 
     Sub play_lagu1()
-        Dim formatsong, artist, title, id, nextsongartist, nextsong As String
-        Dim songid, idsong As Integer
-        Dim play, lcformatAdvSound As String
+        Dim formatsong, songPath, title, volume, nextSongPath, nextsong As String
+        Dim songid, playlistId As Integer
+        Dim popularity, lcformatAdvSound As String
 
 
         Try
@@ -336,9 +336,9 @@ Partial Public Class PlayerDouble
                 FLoading.txtpreset_form.Text = "1"
             ElseIf FLoading.txtcat.Text = "1" Then
 
-                id = ""
+                volume = ""
                 nextsong = ""
-                nextsongartist = ""
+                nextSongPath = ""
 
                 If CheckPause = False Then
                     ' The title sits in column 1 for the playlist panel and in column 0 otherwise.
@@ -348,12 +348,12 @@ Partial Public Class PlayerDouble
                         title = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(0).Value
                     End If
 
-                    artist = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(2).Value
-                    id = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(3).Value
+                    songPath = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(2).Value
+                    volume = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(3).Value
                     formatsong = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(4).Value
-                    play = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(7).Value
+                    popularity = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(7).Value
                     songid = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(8).Value
-                    idsong = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(9).Value
+                    playlistId = FDgv3.dgvPlayList.Rows(FDgv3.dgvPlayList.CurrentCell.RowIndex).Cells(9).Value
 
                     If formatsong = "ST" Then
                         formatsong = 1
@@ -369,19 +369,19 @@ Partial Public Class PlayerDouble
                     If FDgv3.dgvPlayList.Rows.Count > 0 Then
                         formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
                         nextsong = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
-                        nextsongartist = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
+                        nextSongPath = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
                     Else
                         formVideoPlayer.txtLblNextSongs2.Text = "No Song"
                     End If
 
-                    k_player2.k_play2(artist, title, nextsong, nextsongartist, id, formatsong, lcformatAdvSound, play, songid)
+                    k_player2.k_play2(songPath, title, nextsong, nextSongPath, volume, formatsong, lcformatAdvSound, popularity, songid)
 
                     CheckPlay = True
                     txtCheckPlaystate2.Text = "True"
                     CheckPause = False
 
                     ' The next-song values were read from row 0 before this deletion.
-                    FLoading.playlist_id.Text = idsong
+                    FLoading.playlist_id.Text = playlistId
                     FLoading.del_playlist()
 
                 Else
@@ -416,18 +416,18 @@ Partial Public Class PlayerDouble
     End Sub
 
     Private Sub play_lagu2()
-        Dim Artist As String
+        Dim songPath As String
         Dim title As String
 
-        Dim channel, lcformatAdvSound As Integer
+        Dim channel, songCategory As Integer
 
-        Dim playValue As Integer
+        Dim songHits As Integer
 
         Dim idclick As Integer
-        Dim nextsong As String
+        Dim nextSongPath As String
 
-        Dim id As String
-        Dim songid As Integer
+        Dim singer As String
+        Dim popularity As Integer
         Try
 
             If FLoading.txtpreset_form.Text = "2" Then
@@ -443,17 +443,16 @@ Partial Public Class PlayerDouble
                 If CheckPause = False Then
 
 
-                    ' This grid's column layout differs from the one play_lagu reads: 0 id, 1
-                    ' title, 2 artist, 3 duration, 4 format, 5 advanced sound, 6 play, 7 song id,
-                    ' 8 click id.
+                    ' The cells are read by position: 0 singer, 1 title, 2 path, 3 volume, 4 format,
+                    ' 5 category, 6 hits, 7 popularity, 8 click id.
                     title = dgvSongList.SelectedCells(1).Value.ToString().Trim()
-                    id = dgvSongList.SelectedCells(0).Value.ToString().Trim()
-                    Artist = dgvSongList.SelectedCells(2).Value.ToString().Trim()
+                    singer = dgvSongList.SelectedCells(0).Value.ToString().Trim()
+                    songPath = dgvSongList.SelectedCells(2).Value.ToString().Trim()
 
                     Dim formatsong As String
 
-                    Dim duration As Integer
-                    duration = dgvSongList.SelectedCells(3).Value.ToString().Trim()
+                    Dim volume As Integer
+                    volume = dgvSongList.SelectedCells(3).Value.ToString().Trim()
                     formatsong = dgvSongList.SelectedCells(4).Value.ToString().Trim()
 
                     If formatsong = "ST" Then
@@ -471,9 +470,9 @@ Partial Public Class PlayerDouble
 
                     ' These cells are converted from trimmed text. A non-numeric value raises
                     ' before add_playlist, so the Catch leaves the song unqueued.
-                    lcformatAdvSound = dgvSongList.SelectedCells(5).Value.ToString().Trim()
-                    playValue = dgvSongList.SelectedCells(6).Value.ToString().Trim()
-                    songid = dgvSongList.SelectedCells(7).Value.ToString().Trim()
+                    songCategory = dgvSongList.SelectedCells(5).Value.ToString().Trim()
+                    songHits = dgvSongList.SelectedCells(6).Value.ToString().Trim()
+                    popularity = dgvSongList.SelectedCells(7).Value.ToString().Trim()
                     idclick = dgvSongList.SelectedCells(8).Value.ToString().Trim()
 
                     ' The song is queued by id through FLoading rather than played directly.
@@ -488,7 +487,7 @@ Partial Public Class PlayerDouble
 
                 If FDgv3.dgvPlayList.RowCount > 0 Then
                     formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
-                    nextsong = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
+                    nextSongPath = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
                 Else
                     formVideoPlayer.txtLblNextSongs2.Text = "No Song"
                 End If
