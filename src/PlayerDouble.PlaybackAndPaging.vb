@@ -16,15 +16,15 @@ Partial Public Class PlayerDouble
 
     Private Sub play_lagu3()
 
-        Dim lcCodeSong As String = ""
+        Dim lcPathSong As String = ""
         Dim lcTitleSong As String = ""
-        Dim lcSingerSong As String = ""
-        Dim lcPitchVSong As Integer
+        Dim lcVolumeSong As String = ""
+        Dim lcIdSong As Integer
         Dim lcTempoVSong As String
-        Dim lcVocalSong As String
-        Dim lcVocal As String
+        Dim lcPopularSong As String
+        Dim lcNextSong As String
         Dim lcStreamRes As Integer
-        lcVocal = ""
+        lcNextSong = ""
 
         ' Each step may throw on a missing selection, an empty grid or a non-numeric cell. The
         ' empty Catch ends the method silently at the first failure.
@@ -45,12 +45,12 @@ Partial Public Class PlayerDouble
                 If CheckPause = False Then    ' when pause = false
 
                     lcTitleSong = dgvMovieList.SelectedCells(1).Value.ToString.Trim
-                    lcCodeSong = dgvMovieList.SelectedCells(2).Value.ToString.Trim
-                    lcSingerSong = dgvMovieList.SelectedCells(3).Value.ToString.Trim
-                    lcVocalSong = ""
-                    lcPitchVSong = 0
+                    lcPathSong = dgvMovieList.SelectedCells(2).Value.ToString.Trim
+                    lcVolumeSong = dgvMovieList.SelectedCells(3).Value.ToString.Trim
+                    lcPopularSong = ""
+                    lcIdSong = 0
 
-                    k_player2.k_play2(lcCodeSong, lcTitleSong, lcVocal, lcCodeSong, lcSingerSong, lcStreamRes, lcChannelOff, lcVocalSong, lcPitchVSong)
+                    k_player2.k_play2(lcPathSong, lcTitleSong, lcNextSong, lcPathSong, lcVolumeSong, lcStreamRes, lcChannelOff, lcPopularSong, lcIdSong)
                     CheckPlay = True
                     txtCheckPlaystate2.Text = "True"
                     CheckPause = False
@@ -93,13 +93,13 @@ Partial Public Class PlayerDouble
 
         Dim lcVocal As Integer
         Dim lcStreamRes As Integer
-        Dim lcPitch As Integer
-        Dim lcTempo As Integer
-        Dim PlaylistId As Integer
-        Dim lcIsMovie As Integer
-        Dim lcPitchVocal As Integer
-        Dim lcCodeSong As String
-        Dim lcVocalSong As String
+        Dim lcCategory As Integer
+        Dim lcHits As Integer
+        Dim lcIdSong As Integer
+        Dim lcPopularSong As Integer
+        Dim lcVolumeSong As Integer
+        Dim lcSingerSong As String
+        Dim lcPathSong As String
         Dim lcTitleSong As String
         Dim lcStreamResSong As String
 
@@ -117,9 +117,9 @@ Partial Public Class PlayerDouble
                 Dim ds As New DataSet
 
                 lcTitleSong = dgvSongList.SelectedCells(1).Value.ToString.Trim
-                lcCodeSong = dgvSongList.SelectedCells(0).Value.ToString.Trim
-                lcVocalSong = dgvSongList.SelectedCells(2).Value.ToString.Trim
-                lcPitchVocal = dgvSongList.SelectedCells(3).Value.ToString.Trim
+                lcSingerSong = dgvSongList.SelectedCells(0).Value.ToString.Trim
+                lcPathSong = dgvSongList.SelectedCells(2).Value.ToString.Trim
+                lcVolumeSong = dgvSongList.SelectedCells(3).Value.ToString.Trim
                 lcStreamResSong = dgvSongList.SelectedCells(4).Value.ToString.Trim
 
                 ' Stream codes map ST to 1, L to 2 and R to 3. Any other code leaves lcStreamRes
@@ -137,12 +137,12 @@ Partial Public Class PlayerDouble
 
                 ' Integer targets are converted from text implicitly, so a non-numeric cell throws
                 ' here and the song is not added.
-                lcPitch = dgvSongList.SelectedCells(5).Value.ToString.Trim
-                lcTempo = dgvSongList.SelectedCells(6).Value.ToString.Trim
-                lcIsMovie = dgvSongList.SelectedCells(7).Value.ToString.Trim
-                PlaylistId = dgvSongList.SelectedCells(8).Value.ToString.Trim
+                lcCategory = dgvSongList.SelectedCells(5).Value.ToString.Trim
+                lcHits = dgvSongList.SelectedCells(6).Value.ToString.Trim
+                lcPopularSong = dgvSongList.SelectedCells(7).Value.ToString.Trim
+                lcIdSong = dgvSongList.SelectedCells(8).Value.ToString.Trim
                 ' The playlist entry to add is passed to FLoading through id_lagu.Text.
-                FLoading.id_lagu.Text = PlaylistId
+                FLoading.id_lagu.Text = lcIdSong
                 FLoading.add_playlist()
 
                 ' Playback starts only when nothing is playing, the duration box reads 0 and the
@@ -164,7 +164,7 @@ Partial Public Class PlayerDouble
                 ' The label shows the current queue head, or "No Song" when the queue is empty.
                 If FDgv3.dgvPlayList.Rows.Count > 0 Then
                     formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
-                    Dim lcNextLvolume2 As String = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
+                    Dim lcNextPath As String = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
                 Else
                     formVideoPlayer.txtLblNextSongs2.Text = "No Song"
                 End If
@@ -196,37 +196,37 @@ Partial Public Class PlayerDouble
             ' still playing.
             If FDgv3.dgvPlayList.Rows.Count > 0 Then
 
-                Dim lcCodeSong As String = ""
+                Dim lcPathSong As String = ""
                 Dim lcTitleSong As String = ""
-                Dim lcSingerSong As String = ""
+                Dim lcVolumeSong As String = ""
                 Dim lcChannel As Integer
-                Dim lcPitchVSong As Integer
-                Dim lcTempoVSong As Integer
+                Dim lcIdSong As Integer
+                Dim lcPlaylistId As Integer
                 Dim lcVocalSong As String
-                Dim lcVocal As String
+                Dim lcNextPath As String
                 Dim lcNextLagu As String
-                Dim lcIsMovieFile As String
+                Dim lcPopularSong As String
 
-                lcVocal = ""
+                lcNextPath = ""
                 lcNextLagu = ""
                 lcVocalSong = ""
-                lcIsMovieFile = ""
+                lcPopularSong = ""
 
                 ' The queue head is started when the play flag is clear or the player reports
                 ' Stopped. While a song is playing, only the next-song label is updated.
                 If CheckPlay = False Or formVideoPlayer.AxWMPvideo.playState = WMPLib.WMPPlayState.wmppsStopped Then
 
                     lcTitleSong = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
-                    lcCodeSong = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
-                    lcSingerSong = FDgv3.dgvPlayList.Rows(0).Cells(3).Value
+                    lcPathSong = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
+                    lcVolumeSong = FDgv3.dgvPlayList.Rows(0).Cells(3).Value
                     lcVocalSong = FDgv3.dgvPlayList.Rows(0).Cells(4).Value
-                    lcIsMovieFile = FDgv3.dgvPlayList.Rows(0).Cells(7).Value
-                    lcPitchVSong = FDgv3.dgvPlayList.Rows(0).Cells(8).Value
-                    lcTempoVSong = FDgv3.dgvPlayList.Rows(0).Cells(9).Value
+                    lcPopularSong = FDgv3.dgvPlayList.Rows(0).Cells(7).Value
+                    lcIdSong = FDgv3.dgvPlayList.Rows(0).Cells(8).Value
+                    lcPlaylistId = FDgv3.dgvPlayList.Rows(0).Cells(9).Value
                     lcChannel = 1
                     ' Cell 9 is copied to FLoading.playlist_id before del_playlist, because
                     ' del_playlist deletes the entry identified by that value.
-                    FLoading.playlist_id.Text = lcTempoVSong  'playlist id
+                    FLoading.playlist_id.Text = lcPlaylistId  'playlist id
                     FLoading.del_playlist()
 
                     ' The channel code becomes "1", "2" or "3" in a String variable before it is
@@ -252,7 +252,7 @@ Partial Public Class PlayerDouble
 
                     End If
 
-                    k_player2.k_play2(lcCodeSong, lcTitleSong, lcNextLagu, lcVocal, lcSingerSong, lcVocalSong, lcChannel, lcIsMovieFile, lcPitchVSong)
+                    k_player2.k_play2(lcPathSong, lcTitleSong, lcNextLagu, lcNextPath, lcVolumeSong, lcVocalSong, lcChannel, lcPopularSong, lcIdSong)
 
                     FLoading.refresh_playlist()
                     CheckPlay = True
@@ -268,7 +268,7 @@ Partial Public Class PlayerDouble
 
                     If FDgv3.dgvPlayList.Rows.Count > 0 Then
                         formVideoPlayer.txtLblNextSongs2.Text = FDgv3.dgvPlayList.Rows(0).Cells(1).Value
-                        lcVocal = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
+                        lcNextPath = FDgv3.dgvPlayList.Rows(0).Cells(2).Value
 
                     Else
                         formVideoPlayer.txtLblNextSongs2.Text = "No Song"
