@@ -9,8 +9,8 @@ Partial Public Class PlayerDouble
     Private Sub preview()
         Dim spare1 As String
         Dim songPath As String = ""
-        Dim detail7, detail4 As String
-        Dim original As String = ""
+        Dim popularity, formatsong As String
+        Dim volume As String = ""
         Dim artist As String = ""
         Dim spare2 As String
         Dim title As String = ""
@@ -34,9 +34,9 @@ Partial Public Class PlayerDouble
         artist = dgvSongList.SelectedCells(0).Value.ToString.Trim
         title = dgvSongList.SelectedCells(1).Value.ToString.Trim
         songPath = dgvSongList.SelectedCells(2).Value.ToString.Trim
-        original = dgvSongList.SelectedCells(3).Value.ToString.Trim
-        detail4 = dgvSongList.SelectedCells(4).Value.ToString.Trim
-        detail7 = dgvSongList.SelectedCells(7).Value.ToString.Trim
+        volume = dgvSongList.SelectedCells(3).Value.ToString.Trim
+        formatsong = dgvSongList.SelectedCells(4).Value.ToString.Trim
+        popularity = dgvSongList.SelectedCells(7).Value.ToString.Trim
         ' Artist and title come from positions 0 and 1, the same grid columns the slider methods
         ' use for the atxt and ttxt slots.
         FPreview.lbl_artist_title.Text = artist & " - " & title
