@@ -40,8 +40,8 @@ Partial Public Class PlayerBody
                 tipe = ""
                 Dim NextSongs As String
                 NextSongs = ""
-                Dim songTitle As String
-                songTitle = ""
+                Dim songTitleArtist As String
+                songTitleArtist = ""
                 Dim path As String
                 path = ""
                 Dim popularity As String
@@ -49,12 +49,12 @@ Partial Public Class PlayerBody
                 channeloffs = ""
 
                 If Not CheckPause Then
-                    ' In "playlist" mode the file reference sits in column 1; in every other mode
-                    ' it is in column 0.
+                    ' In "playlist" mode the name shown is the title in column 1; in every other
+                    ' mode it is the singer in column 0.
                     If txtPnlSongPlay.Text = "playlist" Then
-                        songTitle = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(1).Value
+                        songTitleArtist = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(1).Value
                     Else
-                        songTitle = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(0).Value
+                        songTitleArtist = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(0).Value
                     End If
 
                     judul = dgvPlayList.Rows(dgvPlayList.CurrentCell.RowIndex).Cells(2).Value
@@ -86,7 +86,7 @@ Partial Public Class PlayerBody
                     End If
                     channeloffs = 1
                     lcChannelOff = CInt(vocalstate)
-                    k_player.k_play(judul, songTitle, NextSongs, penyanyi, vocalstate, channeloffs, popularity, SongID)
+                    k_player.k_play(judul, songTitleArtist, NextSongs, penyanyi, vocalstate, channeloffs, popularity, SongID)
                     CheckPlay = True
                     txtCheckPlaystate.Text = "True"
                     CheckPause = False
