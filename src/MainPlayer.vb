@@ -5,7 +5,7 @@ Public Class MainPlayer
 
     Private Sub MainPlayer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim dont As String = System.Windows.Forms.Application.StartupPath & "\source\promo\promo.swf"
+        Dim promo As String = System.Windows.Forms.Application.StartupPath & "\source\promo\promo.swf"
 
         ' "4:3" gives 1024x768; any other value gives 1280x720.
         If FLoading.lbl_resolusi.Text = "4:3" Then
@@ -15,7 +15,7 @@ Public Class MainPlayer
         End If
 
         CenterToScreen()
-        FlashMainPlayer.Movie = dont
+        FlashMainPlayer.Movie = promo
         FlashMainPlayer.AllowFullScreen = True
         FlashMainPlayer.Play()
     End Sub
