@@ -8,7 +8,7 @@ Imports System.Security.Cryptography
 Partial Public Class FLoading
     Inherits System.Windows.Forms.Form
 
-    Private h As System.Net.IPHostEntry
+    Private hostEntry As System.Net.IPHostEntry
     Private screentype As String
     Private deviceHandle As Integer
     Private Declare Function usb_relay_device_close_one_relay_channel Lib "usb_relay_device.dll" (ByVal handle_Renamed As Integer, ByVal channel As Integer) As Integer

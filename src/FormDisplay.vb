@@ -30,7 +30,7 @@ Public Class formDisplay
 	Dim BgDisplay2 As String = Application.StartupPath & "\source\image\displayvideo.png"
 	Dim RunText As String
 	Dim ipaddress As String
-	Dim h As IPHostEntry = Dns.GetHostByName(Dns.GetHostName())
+	Dim hostEntry As IPHostEntry = Dns.GetHostByName(Dns.GetHostName())
 	Dim mc As ManagementClass
 	Dim mo As ManagementObject
 	Dim run As Integer
@@ -184,7 +184,7 @@ Public Class formDisplay
 	End Sub
 	Private Sub TimerBilling_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		Dim name As String = Environment.MachineName
-		ipaddress = CType(h.AddressList.GetValue(0), IPAddress).ToString
+		ipaddress = CType(hostEntry.AddressList.GetValue(0), IPAddress).ToString
 
 		Dim ip As String = ipaddress
 		Dim mac As String = getMacAddress()
