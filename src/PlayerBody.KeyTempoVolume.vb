@@ -10,13 +10,13 @@ Partial Public Class PlayerBody
             ' TopMost is dropped so that FKey, once brought to front, is not kept behind this
             ' form.
             Me.TopMost = False
-            Dim keyValue As String
-            keyValue = FLoading.txtkey.Text
+            Dim pitch As String
+            pitch = FLoading.txtkey.Text
             ' The text is converted to Double for the subtraction and stored back as text. For
             ' example, "1.2" becomes "1.1".
-            keyValue = Val(keyValue - 0.1)
+            pitch = Val(pitch - 0.1)
 
-            FLoading.txtkey.Text = keyValue
+            FLoading.txtkey.Text = pitch
 
             ' A pitch factor of 0.5–1.5 in steps of 0.1 is shown as -5 to +5, and 1 (normal) is
             ' shown as 0. For example, 1.2 is shown as "2".
@@ -59,11 +59,11 @@ Partial Public Class PlayerBody
             FKey.Show()
             FKey.BringToFront()
             Me.TopMost = False
-            Dim keyValue As String
-            keyValue = FLoading.txtkey.Text
-            keyValue = Val(keyValue + 0.1)
+            Dim pitch As String
+            pitch = FLoading.txtkey.Text
+            pitch = Val(pitch + 0.1)
 
-            FLoading.txtkey.Text = keyValue
+            FLoading.txtkey.Text = pitch
 
             If FLoading.txtkey.Text <= 0.5 Then
                 FLoading.txtkey.Text = 0.5
@@ -100,9 +100,9 @@ Partial Public Class PlayerBody
     Private Sub key_normal()
         Try
             FLoading.txtkey.Text = "1"
-            Dim keyValue As String
-            keyValue = 1
-            FLoading.txtkey.Text = Val(keyValue)
+            Dim pitch As String
+            pitch = 1
+            FLoading.txtkey.Text = Val(pitch)
             PlayerSingle.acc.API.Pitch = Val(FLoading.txtkey.Text)
             FKey.Show()
             FKey.BringToFront()
@@ -116,27 +116,27 @@ Partial Public Class PlayerBody
 #Region "tempo++"
 
     ''' <summary>
-    ''' This has no Try block, so non-numeric txttempo text makes tempoValue + 0.2 throw to the caller.
+    ''' This has no Try block, so non-numeric txttempo text makes tempo + 0.2 throw to the caller.
     ''' </summary>
     Private Sub tempo_up()
         FTempo.Show()
         FTempo.BringToFront()
         Me.TopMost = False
 
-        Dim tempoValue As String
-        tempoValue = FLoading.txttempo.Text
+        Dim tempo As String
+        tempo = FLoading.txttempo.Text
 
         ' Going up steps 0.2 at or above 1 and 0.05 below 1, giving 0.75, 0.8 … 0.95, 1, then 1.2
         ' … 2. For example, 0.95 goes to 1, and 1 goes to 1.2.
         If Val(FLoading.txttempo.Text) >= 1 Then
-            tempoValue = Val(tempoValue + 0.2)
+            tempo = Val(tempo + 0.2)
         ElseIf Val(FLoading.txttempo.Text) < 1 Then
-            tempoValue = Val(tempoValue + 0.05)
+            tempo = Val(tempo + 0.05)
         End If
-        PlayerSingle.acc.API.Tempo = tempoValue
+        PlayerSingle.acc.API.Tempo = tempo
         ' The text keeps the tempo the player reports back, not the computed value.
-        tempoValue = PlayerSingle.acc.API.Tempo
-        FLoading.txttempo.Text = tempoValue
+        tempo = PlayerSingle.acc.API.Tempo
+        FLoading.txttempo.Text = tempo
         If Val(FLoading.txttempo.Text) <= 0.75 Then
             FLoading.txttempo.Text = 0.75
             FTempo.txt_tempo.Text = "-5"
@@ -179,18 +179,18 @@ Partial Public Class PlayerBody
             FTempo.Show()
             FTempo.BringToFront()
             Me.TopMost = False
-            Dim tempoValue As String
-            tempoValue = FLoading.txttempo.Text
+            Dim tempo As String
+            tempo = FLoading.txttempo.Text
             ' Going down steps 0.2 above 1 and 0.05 at or below 1, so each step undoes tempo_up:
             ' 1.2 goes to 1, and 1 goes to 0.95.
             If Val(FLoading.txttempo.Text) > 1 Then
-                tempoValue = Val(tempoValue - 0.2)
+                tempo = Val(tempo - 0.2)
             ElseIf Val(FLoading.txttempo.Text) <= 1 Then
-                tempoValue = Val(tempoValue - 0.05)
+                tempo = Val(tempo - 0.05)
             End If
-            PlayerSingle.acc.API.Tempo = tempoValue
-            tempoValue = PlayerSingle.acc.API.Tempo
-            FLoading.txttempo.Text = tempoValue
+            PlayerSingle.acc.API.Tempo = tempo
+            tempo = PlayerSingle.acc.API.Tempo
+            FLoading.txttempo.Text = tempo
             If Val(FLoading.txttempo.Text) <= 0.75 Then
                 FLoading.txttempo.Text = 0.75
                 FTempo.txt_tempo.Text = "-5"
